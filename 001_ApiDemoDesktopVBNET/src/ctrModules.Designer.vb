@@ -1,0 +1,195 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Class ctrModules
+    Inherits System.Windows.Forms.UserControl
+
+    'UserControl esegue l'override del metodo Dispose per pulire l'elenco dei componenti.
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Richiesto da Progettazione Windows Form
+    Private components As System.ComponentModel.IContainer
+
+    'NOTA: la procedura che segue è richiesta da Progettazione Windows Form
+    'Può essere modificata in Progettazione Windows Form.  
+    'Non modificarla con l'editor del codice.
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.lblTitle = New System.Windows.Forms.Label()
+        Me.lblDescription = New System.Windows.Forms.Label()
+        Me.btnExecute = New System.Windows.Forms.Button()
+        Me.GroupBoxModule1 = New System.Windows.Forms.GroupBox()
+        Me.TabModule1 = New System.Windows.Forms.TabControl()
+        Me.TabPage3 = New System.Windows.Forms.TabPage()
+        Me.grdResult = New System.Windows.Forms.DataGridView()
+        Me.TabPage4 = New System.Windows.Forms.TabPage()
+        Me.txtJSON = New System.Windows.Forms.RichTextBox()
+        Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.menuCopySelectedValue1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.GroupBoxModule1.SuspendLayout()
+        Me.TabModule1.SuspendLayout()
+        Me.TabPage3.SuspendLayout()
+        CType(Me.grdResult, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.TabPage4.SuspendLayout()
+        Me.ContextMenuStrip1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'lblTitle
+        '
+        Me.lblTitle.AutoSize = True
+        Me.lblTitle.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblTitle.Location = New System.Drawing.Point(27, 24)
+        Me.lblTitle.Name = "lblTitle"
+        Me.lblTitle.Size = New System.Drawing.Size(54, 13)
+        Me.lblTitle.TabIndex = 6
+        Me.lblTitle.Text = "Modules"
+        '
+        'lblDescription
+        '
+        Me.lblDescription.AutoSize = True
+        Me.lblDescription.Location = New System.Drawing.Point(27, 47)
+        Me.lblDescription.Name = "lblDescription"
+        Me.lblDescription.Size = New System.Drawing.Size(169, 13)
+        Me.lblDescription.TabIndex = 8
+        Me.lblDescription.Text = "Get modules visible to current user"
+        '
+        'btnExecute
+        '
+        Me.btnExecute.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnExecute.Location = New System.Drawing.Point(482, 79)
+        Me.btnExecute.Name = "btnExecute"
+        Me.btnExecute.Size = New System.Drawing.Size(75, 23)
+        Me.btnExecute.TabIndex = 2
+        Me.btnExecute.Text = "Execute"
+        Me.btnExecute.UseVisualStyleBackColor = True
+        '
+        'GroupBoxModule1
+        '
+        Me.GroupBoxModule1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.GroupBoxModule1.Controls.Add(Me.TabModule1)
+        Me.GroupBoxModule1.Location = New System.Drawing.Point(18, 108)
+        Me.GroupBoxModule1.Name = "GroupBoxModule1"
+        Me.GroupBoxModule1.Size = New System.Drawing.Size(539, 358)
+        Me.GroupBoxModule1.TabIndex = 15
+        Me.GroupBoxModule1.TabStop = False
+        Me.GroupBoxModule1.Text = "Results"
+        '
+        'TabModule1
+        '
+        Me.TabModule1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.TabModule1.Controls.Add(Me.TabPage3)
+        Me.TabModule1.Controls.Add(Me.TabPage4)
+        Me.TabModule1.Location = New System.Drawing.Point(6, 19)
+        Me.TabModule1.Name = "TabModule1"
+        Me.TabModule1.SelectedIndex = 0
+        Me.TabModule1.Size = New System.Drawing.Size(527, 333)
+        Me.TabModule1.TabIndex = 1
+        '
+        'TabPage3
+        '
+        Me.TabPage3.Controls.Add(Me.grdResult)
+        Me.TabPage3.Location = New System.Drawing.Point(4, 22)
+        Me.TabPage3.Name = "TabPage3"
+        Me.TabPage3.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPage3.Size = New System.Drawing.Size(519, 307)
+        Me.TabPage3.TabIndex = 0
+        Me.TabPage3.Text = "Grid"
+        Me.TabPage3.UseVisualStyleBackColor = True
+        '
+        'grdResult
+        '
+        Me.grdResult.AllowUserToAddRows = False
+        Me.grdResult.AllowUserToDeleteRows = False
+        Me.grdResult.AllowUserToOrderColumns = True
+        Me.grdResult.AllowUserToResizeRows = False
+        Me.grdResult.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.grdResult.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.grdResult.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.grdResult.Location = New System.Drawing.Point(6, 6)
+        Me.grdResult.Name = "grdResult"
+        Me.grdResult.ReadOnly = True
+        Me.grdResult.Size = New System.Drawing.Size(507, 295)
+        Me.grdResult.TabIndex = 0
+        '
+        'TabPage4
+        '
+        Me.TabPage4.Controls.Add(Me.txtJSON)
+        Me.TabPage4.Location = New System.Drawing.Point(4, 22)
+        Me.TabPage4.Name = "TabPage4"
+        Me.TabPage4.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPage4.Size = New System.Drawing.Size(519, 307)
+        Me.TabPage4.TabIndex = 1
+        Me.TabPage4.Text = "JSON"
+        Me.TabPage4.UseVisualStyleBackColor = True
+        '
+        'txtJSON
+        '
+        Me.txtJSON.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txtJSON.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.txtJSON.Location = New System.Drawing.Point(6, 6)
+        Me.txtJSON.Name = "txtJSON"
+        Me.txtJSON.ReadOnly = True
+        Me.txtJSON.Size = New System.Drawing.Size(507, 295)
+        Me.txtJSON.TabIndex = 0
+        Me.txtJSON.Text = ""
+        '
+        'ContextMenuStrip1
+        '
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.menuCopySelectedValue1})
+        Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
+        Me.ContextMenuStrip1.Size = New System.Drawing.Size(181, 48)
+        '
+        'menuCopySelectedValue1
+        '
+        Me.menuCopySelectedValue1.Name = "menuCopySelectedValue1"
+        Me.menuCopySelectedValue1.Size = New System.Drawing.Size(180, 22)
+        Me.menuCopySelectedValue1.Text = "Copy cell value"
+        '
+        'ctrModules
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.Controls.Add(Me.GroupBoxModule1)
+        Me.Controls.Add(Me.btnExecute)
+        Me.Controls.Add(Me.lblDescription)
+        Me.Controls.Add(Me.lblTitle)
+        Me.Name = "ctrModules"
+        Me.Size = New System.Drawing.Size(572, 478)
+        Me.GroupBoxModule1.ResumeLayout(False)
+        Me.TabModule1.ResumeLayout(False)
+        Me.TabPage3.ResumeLayout(False)
+        CType(Me.grdResult, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TabPage4.ResumeLayout(False)
+        Me.ContextMenuStrip1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents lblTitle As System.Windows.Forms.Label
+    Friend WithEvents lblDescription As System.Windows.Forms.Label
+    Friend WithEvents btnExecute As System.Windows.Forms.Button
+    Friend WithEvents GroupBoxModule1 As System.Windows.Forms.GroupBox
+    Friend WithEvents TabModule1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents grdResult As System.Windows.Forms.DataGridView
+    Friend WithEvents txtJSON As System.Windows.Forms.RichTextBox
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents menuCopySelectedValue1 As System.Windows.Forms.ToolStripMenuItem
+End Class
