@@ -128,6 +128,7 @@ Module EnumExtensions
     '''</summary>
     ''' <param name="val">the enum item.</param>
     ''' <returns>Returns a string containing the description of the enumerator, if one exists. Otherwise returns an empty string.</returns>
+    <System.Runtime.CompilerServices.Extension()>
     Public Function ToDescriptionString(val As Enumeration.InterfaceMethods) As String
         ' Reads the DescriptionAttribute on the enum field whose name matches the value. A value
         ' with no member, such as 10, converts to "10", so GetField returns Nothing and this line

@@ -13,7 +13,7 @@ Public Class ctrAddReferences
 #Region "Buttons"
     Private Async Sub btnExecute_Click(sender As Object, e As EventArgs) Handles btnExecute.Click
         Try
-            Dim tk As String = Api.DemoDesktopVB.NET.Helpers.UToken
+            Dim tk As String = Helpers.UToken
 
             ' A null or empty token means no request is sent.
             If Not String.IsNullOrEmpty(tk) Then

@@ -1,9 +1,9 @@
-Imports Api.DemoDesktopVB.NET.AsyncMethods
+Imports AsyncMethods
 Imports System.Net.Http
 Imports Newtonsoft.Json
 
 Public Class ctrAddRelatedFiles
-    Dim Helpers As New Api.DemoDesktopVB.NET.Helpers
+    Dim Helpers As New Helpers
     Public Sub New()
         InitializeComponent()
     End Sub
@@ -30,7 +30,7 @@ Public Class ctrAddRelatedFiles
     ''' </summary>
     Private Async Sub btnExecute_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnExecute.Click
         Try
-            Dim Token As String = Api.DemoDesktopVB.NET.Helpers.UToken
+            Dim Token As String = Helpers.UToken
 
             ' This is checked before touching the file, so nothing is read or sent without a
             ' token.

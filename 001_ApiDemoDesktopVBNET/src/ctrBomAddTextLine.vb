@@ -4,7 +4,7 @@ Imports System.IO.Compression
 Imports Newtonsoft.Json
 Public Class ctrBomAddTextLine
 #Region "Properties"
-    Dim Helpers = New Helpers()
+    Dim Helpers As New Helpers()
 #End Region
 
 #Region "Constructor"
@@ -30,7 +30,7 @@ Public Class ctrBomAddTextLine
                 ' The spinners limit each id to 1 through 1,000,000, so no zero id is sent; the
                 ' view name is sent as typed, even when empty.
                 Dim AddTextLine = New With {.object_id = numObjectId.Value, .record_id = numRecordId.Value, .config_id = numConfigId.Value, .view_name = txtViewName.Text}
-                Dim response = Helpers.GetResponse(AddTextLine, "BOM/AddTextLineBom", "", True)
+                Dim response = Helpers.GetResponse(Of Object)(AddTextLine, "BOM/AddTextLineBom", "", True)
 
                 Dim content = Await response
 

@@ -2,7 +2,7 @@ Imports System.Net.Http
 Imports Newtonsoft.Json
 
 Public Class ctrBomChangeMarkers
-    Dim Helpers = New Helpers()
+    Dim Helpers As New Helpers()
 
     ''' <summary>
     ''' Async Sub event handler: nothing awaits it, so this Try/Catch is the only place its

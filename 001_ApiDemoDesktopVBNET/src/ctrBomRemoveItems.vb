@@ -12,7 +12,7 @@ Public Class ctrBomRemoveItems
     ''' </summary>
     Private Async Sub btnExecute_Click_1(sender As Object, e As EventArgs) Handles btnExecute.Click
         Try
-            Dim uToken As String = Api.DemoDesktopVB.NET.Helpers.UToken
+            Dim uToken As String = Helpers.UToken
 
 
             If Not String.IsNullOrEmpty(uToken) Then
@@ -53,19 +53,19 @@ Public Class ctrBomRemoveItems
                         If objResponse IsNot Nothing Then
                             ' Success only chooses the icon. The service's Message is shown either
                             ' way.
-                            MessageBox.Show(objResponse.Message, Api.DemoDesktopVB.NET.g_ApplicationTile, MessageBoxButtons.OK, If(objResponse.Success, MessageBoxIcon.Information, MessageBoxIcon.Error))
+                            MessageBox.Show(objResponse.Message, g_ApplicationTile, MessageBoxButtons.OK, If(objResponse.Success, MessageBoxIcon.Information, MessageBoxIcon.Error))
                         End If
                     Else
-                        MessageBox.Show("An error occurred. Please Try Again!", Api.DemoDesktopVB.NET.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        MessageBox.Show("An error occurred. Please Try Again!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
                 Else
-                    MessageBox.Show("An error occurred. Please Try Again!", Api.DemoDesktopVB.NET.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show("An error occurred. Please Try Again!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
             Else
-                MessageBox.Show("You must provide a valid Token!", Api.DemoDesktopVB.NET.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("You must provide a valid Token!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Catch ex As Exception
-            MessageBox.Show(ex.Message, Api.DemoDesktopVB.NET.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(ex.Message, g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 End Class

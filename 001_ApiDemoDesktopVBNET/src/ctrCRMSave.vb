@@ -65,7 +65,7 @@ Public Class ctrCRMSave
         txtJSON.Text = ""
         Try
 
-            Dim uToken = Api.DemoDesktopVB.NET.Helpers.UToken
+            Dim uToken = Helpers.UToken
 
             If (Not String.IsNullOrEmpty(uToken)) Then
                 Dim PropertyCardFieldsParameters As New List(Of PropertyCardFieldsParameters)
@@ -89,7 +89,7 @@ Public Class ctrCRMSave
                   .fields = PropertyCardFieldsParameters
                 }
 
-                Dim res = Await Helpers.GetResponse(createParameters, "PropertyCard/CreateCase", "", True)
+                Dim res = Await Helpers.GetResponse(Of Object)(createParameters, "PropertyCard/CreateCase", "", True)
 
                 If (res.ResultInsert IsNot Nothing) Then
                     Dim resultJSON = Await res.ResultInsert.Content.ReadAsStringAsync
@@ -122,7 +122,7 @@ Public Class ctrCRMSave
 
     Private Async Sub LoadFields()
         Try
-            Dim uToken = Api.DemoDesktopVB.NET.Helpers.UToken
+            Dim uToken = Helpers.UToken
 
             If (Not String.IsNullOrEmpty(uToken)) Then
                 Dim createParameters = New With {
@@ -133,7 +133,7 @@ Public Class ctrCRMSave
 
                 'Groups and properties
 
-                Dim res = Await Helpers.GetResponse(createParameters, "PropertyCard/GroupsAndFieldsSettings?", "", False)
+                Dim res = Await Helpers.GetResponse(Of Object)(createParameters, "PropertyCard/GroupsAndFieldsSettings?", "", False)
 
                 ' An empty body is reported with the token message.
                 If (res.Body IsNot Nothing AndAlso res.Body <> "") Then
@@ -147,7 +147,7 @@ Public Class ctrCRMSave
                         ' Rows with a blank system_name are dropped because system_name is the key
                         ' sent on create. In VB a Nothing string also equals "", so those rows are
                         ' dropped too.
-                        Dim dt = Api.DemoDesktopVB.NET.Helpers.ConvertToDataTable(fields.Where(Function(x) x.system_name <> "").ToList, "")
+                        Dim dt = Helpers.ConvertToDataTable(fields.Where(Function(x) x.system_name <> "").ToList, "")
                         ' Added after the conversion as the only editable column; btnExecute reads
                         ' it back by this exact name.
                         dt.Columns.Add("Values", GetType(String))

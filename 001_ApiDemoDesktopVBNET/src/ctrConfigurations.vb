@@ -10,7 +10,7 @@ Public Class ctrConfigurations
         txtJSON.Clear()
 
         Try
-            Dim strToken As String = Api.DemoDesktopVB.NET.Helpers.UToken
+            Dim strToken As String = Helpers.UToken
             If Not String.IsNullOrEmpty(strToken) Then
                 ' numObjectId only allows 1 to 1000000, so object_id is never zero.
                 Dim parameters = New With {.object_id = numObjectId.Value, .record_guid = txtRecordGuid.Text}

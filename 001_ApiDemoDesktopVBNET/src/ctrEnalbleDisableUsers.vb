@@ -17,7 +17,7 @@ Public Class ctrEnalbleDisableUsers
 
     Private Async Sub BtnEnableDisableUser_Click(sender As Object, e As EventArgs) Handles BtnEnableDisableUser.Click
         Try
-            Dim strToken As String = Api.DemoDesktopVB.NET.Helpers.UToken
+            Dim strToken As String = Helpers.UToken
             If Not String.IsNullOrEmpty(strToken) Then
                 Dim userId As New List(Of Long)()
 

@@ -27,7 +27,7 @@ Public Class ctrExportFilesWithTemplate
             btnExecute.Enabled = False
 
             Try
-                Dim Token As String = Api.DemoDesktopVB.NET.Helpers.UToken
+                Dim Token As String = Helpers.UToken
 
                 If Not String.IsNullOrEmpty(Token) Then
                     Dim json = New With {

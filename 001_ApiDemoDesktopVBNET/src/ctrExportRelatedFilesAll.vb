@@ -19,7 +19,7 @@ Public Class ctrExportRelatedFilesAll
       ' re-enabled after the Try block, even when an exception was caught.
       btnExecute.Enabled = False
       Try
-        Dim Token As String = Api.DemoDesktopVB.NET.Helpers.UToken
+        Dim Token As String = Helpers.UToken
         If Not String.IsNullOrEmpty(Token) Then
           ' A cleared NumericUpDown shows blank text; 1 is the control's Minimum.
           If String.IsNullOrWhiteSpace(numRecordId.Text) Then

@@ -45,7 +45,7 @@ Public Class ctrFieldInfo
 
         Try
 
-            Dim m_strToken As String = Api.DemoDesktopVB.NET.Helpers.UToken
+            Dim m_strToken As String = Helpers.UToken
 
             ' With no token nothing is requested and no message is shown.
             If String.IsNullOrEmpty(m_strToken) = False Then
@@ -72,7 +72,7 @@ Public Class ctrFieldInfo
 
                         r_oResult.Add(oResult)
 
-                        grdResult.DataSource = Api.DemoDesktopVB.NET.Helpers.ConvertToDataTable(Of PropertyFieldResourcesModel)(r_oResult, "FieldInfo")
+                        grdResult.DataSource = Helpers.ConvertToDataTable(Of PropertyFieldResourcesModel)(r_oResult, "FieldInfo")
 
                     End If
 

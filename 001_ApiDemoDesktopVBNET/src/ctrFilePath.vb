@@ -11,7 +11,7 @@ Public Class ctrFilePath
 
         Try
 
-            Dim token = Api.DemoDesktopVB.NET.Helpers.UToken
+            Dim token = Helpers.UToken
 
             If Not String.IsNullOrEmpty(token) Then
 
@@ -23,7 +23,7 @@ Public Class ctrFilePath
 
                 response = Await Helpers.GetResponse(Of Object)(paramObject, "File/FilePath?", "Get", False)
 
-                If response.Body IsNot Nothing And response.Result.StatusCode = Net.HttpStatusCode.OK Then
+                If response.Body IsNot Nothing And response.Result.StatusCode = System.Net.HttpStatusCode.OK Then
                     Dim j = Newtonsoft.Json.Linq.JToken.Parse(response.Body)
                     txtJSON.Text = j.ToString(Newtonsoft.Json.Formatting.Indented)
                 Else

@@ -32,7 +32,7 @@ Public Class ctrFileVersion
             Dim response As AsyncMethods.WebRequest.Response
             Dim objVersion As List(Of VersionsData)
 
-            strToken = Api.DemoDesktopVB.NET.Helpers.UToken
+            strToken = Helpers.UToken
             If String.IsNullOrEmpty(strToken) Then
                 MessageBox.Show("You must provide a valid Token!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
@@ -50,7 +50,7 @@ Public Class ctrFileVersion
                     objVersion = JsonConvert.DeserializeObject(Of List(Of VersionsData))(response.Body)
 
                     ' An empty list leaves the grid with no columns.
-                    If objVersion.Any Then grdResult.DataSource = Api.DemoDesktopVB.NET.Helpers.ConvertToDataTable(objVersion, "")
+                    If objVersion.Any Then grdResult.DataSource = Helpers.ConvertToDataTable(objVersion, "")
                 Else
                     MessageBox.Show(Helpers.GetErrorMessage(response), g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If

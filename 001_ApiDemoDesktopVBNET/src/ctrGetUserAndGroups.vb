@@ -40,7 +40,7 @@ Public Class ctrGetUserAndGroups
 
             'Check for a valid token
             If Not String.IsNullOrEmpty(strToken) Then
-                Dim objResponse As AsyncMethods.WebRequest.Response = Await Helpers.GetResponse(Nothing, "UsersAndGroups/GetUsersAndGroups?", "", False)
+                Dim objResponse As AsyncMethods.WebRequest.Response = Await Helpers.GetResponse(Of Object)(Nothing, "UsersAndGroups/GetUsersAndGroups?", "", False)
 
                 If Not objResponse.Body Is Nothing Then
                     ' JToken.Parse throws on a body that is not JSON; the Catch below reports it,

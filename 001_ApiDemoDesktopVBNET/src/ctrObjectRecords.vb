@@ -168,7 +168,7 @@ Public Class ctrObjectRecords
             'disable button
             btnExecute.Enabled = False
 
-            Dim l_strToken = Api.DemoDesktopVB.NET.Helpers.UToken
+            Dim l_strToken = Helpers.UToken
 
             If Not String.IsNullOrEmpty(l_strToken) Then
                 'Build values to transfer to request object
@@ -180,7 +180,7 @@ Public Class ctrObjectRecords
                 Dim objBody = New With {.object_id = numObjectId.Value, .show_all = bbShowAll, .include_subfolders = bbIncludeSubfolders, .page_number = numPageNumber.Value, .page_size = numItemsPerPage.Value, .fields_name = txtSearchIn.Text, .simple_text = txtSearchFor.Text, .include_custom_fields = bbIncludeCustomFields}
 
                 'Make async API request
-                Dim response = Await Helpers.GetResponse(objBody, "Objects/ObjectRecords?", "", False)
+                Dim response = Await Helpers.GetResponse(Of Object)(objBody, "Objects/ObjectRecords?", "", False)
 
                 If response.Body IsNot Nothing Then
                     'Format the Json

@@ -9,7 +9,7 @@ Public Class ctrPerformCheckIn
   ''' </summary>
   Private Async Sub btnExecute_Click(sender As Object, e As EventArgs) Handles btnExecute.Click
     Try
-      Dim uToken As String = Api.DemoDesktopVB.NET.Helpers.UToken
+      Dim uToken As String = Helpers.UToken
       If (Not String.IsNullOrEmpty(uToken)) Then
         ' Both numbers are Decimal values limited by the designer to 1 to 1000000. The GUID text
         ' is sent as typed, with no format check.

@@ -15,7 +15,7 @@ Public Class ctrPerformCheckInBatch
 
     Private Async Sub btnExecute_Click(sender As Object, e As EventArgs) Handles btnExecute.Click
         Try
-            Dim uToken As String = Api.DemoDesktopVB.NET.Helpers.UToken
+            Dim uToken As String = Helpers.UToken
             ' Without a token, no request is sent.
             If String.IsNullOrEmpty(uToken) = False Then
 

@@ -21,7 +21,7 @@ Public Class ctrPerformCheckOut
 
         Try
 
-            Dim _UToken As String = Api.DemoDesktopVB.NET.Helpers.UToken
+            Dim _UToken As String = Helpers.UToken
             ' Without a token no request is sent.
             If Not String.IsNullOrEmpty(_UToken) Then
 

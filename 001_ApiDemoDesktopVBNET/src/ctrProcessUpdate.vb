@@ -1,5 +1,4 @@
 Imports Newtonsoft.Json
-Imports Api.DemoDesktopVB.NET.Extensions
 
 Public Class ctrProcessUpdate
     Public Class PropertyCardFieldsParameters

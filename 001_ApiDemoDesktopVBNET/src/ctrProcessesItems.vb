@@ -196,7 +196,7 @@ Public Class ctrProcessesItems
             grvProperties.SuspendLayout()
             Helpers.ShowLoading(True, Me)
             btnExecute.Enabled = False
-            Dim strApiToken As String = Api.DemoDesktopVB.NET.Helpers.UToken
+            Dim strApiToken As String = Helpers.UToken
 
             ' Without a token no request is sent. The grids stay cleared.
             If Not String.IsNullOrEmpty(strApiToken) Then

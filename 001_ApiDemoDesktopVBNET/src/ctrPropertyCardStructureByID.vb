@@ -67,7 +67,7 @@ Public Class ctrPropertyCardStructureByID
                     GroupsAndFieldsResources = Newtonsoft.Json.JsonConvert.DeserializeObject(Of List(Of GroupsAndFieldsResourceModel))(strResponse.Body)
                     If Not GroupsAndFieldsResources Is Nothing Then
                         If GroupsAndFieldsResources.Any Then
-                            grvObjects.DataSource = Api.DemoDesktopVB.NET.Helpers.ConvertToDataTable(GroupsAndFieldsResources, "")
+                            grvObjects.DataSource = Helpers.ConvertToDataTable(GroupsAndFieldsResources, "")
                         End If
                     End If
                 Else

@@ -57,7 +57,7 @@ Public Class ctrPropertyCardStructureSettings
                                            .recordGuid = txtRecordGuid.Text,
                                            .fieldGroupId = numFieldGroupId.Value}
                 If txtRecordGuid.Text IsNot Nothing AndAlso txtRecordGuid.Text <> "" Then
-                    Dim resp = Await Helpers.GetResponse(Parameters, "PropertyCard/GroupsAndFieldsSettings?", "", False)
+                    Dim resp = Await Helpers.GetResponse(Of Object)(Parameters, "PropertyCard/GroupsAndFieldsSettings?", "", False)
                     If resp.Body IsNot Nothing AndAlso resp.Body <> "" Then
                         Me.txtJSON.Text = JToken.Parse(resp.Body).ToString(Formatting.Indented)
 

@@ -3,7 +3,7 @@ Imports System.IO
 Imports Newtonsoft.Json.Linq
 Imports System.Windows.Forms
 Imports AsyncMethods
-Imports Api.DemoDesktopVB.NET.Helpers
+Imports Helpers
 Imports System.Web
 
 Public Class ctrRecordSave

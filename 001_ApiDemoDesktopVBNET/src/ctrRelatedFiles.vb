@@ -23,7 +23,7 @@ Public Class ctrRelatedFiles
                 ' Convert.ToBoolean throw a FormatException.
                 Dim m_Show_All As Boolean = Convert.ToBoolean(If(Me.cmbShowAll.Text = "", "false", Me.cmbShowAll.Text))
                 Dim parameters = New With {Key .record_id = Me.numRecordId.Value, Key .object_id = Me.numObjectId.Value, Key .show_all_revisions = m_Show_All}
-                Dim response = Await Helpers.GetResponse(parameters, "Objects/RelatedFiles?", "", False)
+                Dim response = Await Helpers.GetResponse(Of Object)(parameters, "Objects/RelatedFiles?", "", False)
                 If response.Body IsNot Nothing Then
                     ' The JSON tab is filled before deserializing, so it still shows the body if
                     ' it is not a list; a body that is not JSON throws here.

@@ -12,7 +12,7 @@ Public Class ctrVariants
         Try
 
             ' Check for a valid token
-            Dim Token As String = Api.DemoDesktopVB.NET.Helpers.UToken
+            Dim Token As String = Helpers.UToken
             If Not String.IsNullOrEmpty(Token) Then
 
                 ' Prepare the parameters for the request

@@ -7,7 +7,7 @@ Public Class ctrViews
         ' Cleared first so a failed call leaves no earlier reply on screen.
         txtJSON.Clear()
         Try
-            Dim body As Api.DemoDesktopVB.NET.AsyncMethods.WebRequest.Response
+            Dim body As AsyncMethods.WebRequest.Response
             Dim Token As String = Helpers.UToken
             If Not String.IsNullOrEmpty(Token) Then
                 Dim request As New r(Of Decimal)(numConfigId.Value)

@@ -67,7 +67,7 @@ Public Class ctrWhereUsedSingleLevel
         expanded = New List(Of String)
         Helpers.ShowLoading(True, Me)
         Try
-            Dim UToken As String = Api.DemoDesktopVB.NET.Helpers.UToken
+            Dim UToken As String = Helpers.UToken
 
             If Not String.IsNullOrEmpty(UToken) Then
                 Dim keyVal = txtKey.Text

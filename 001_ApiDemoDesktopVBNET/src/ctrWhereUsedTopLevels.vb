@@ -104,7 +104,7 @@ Public Class ctrWhereUsedTopLevels
         Helpers.ShowLoading(True, Me)
 
         Try
-            Dim uToken = Api.DemoDesktopVB.NET.Helpers.UToken
+            Dim uToken = Helpers.UToken
             If Not String.IsNullOrEmpty(uToken) Then
 
                 Dim numOfVersion = Me.numVersion.Value

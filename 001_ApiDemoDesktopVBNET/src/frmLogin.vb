@@ -38,7 +38,7 @@ Public Class frmLogin
                 Dim methodPath = "Authentication/Authenticate?"
                 Dim url = Helpers.GetUrlFromObject(Of Object)(Data, methodPath)
                 Dim options As New AsyncMethods.WebRequest.Options()
-                Dim Response = Await AsyncMethods.WebRequest.PostAsync(url, options)
+                Dim Response = Await AsyncMethods.WebRequest.modRequest.PostAsync(url, options)
 
                 Dim authResponse As AuthenticateModel
                 If (Response.Result.StatusCode = System.Net.HttpStatusCode.OK) Then
@@ -144,7 +144,7 @@ Public Class frmLogin
         Try
             Dim methodPath = "Authentication/License"
             Dim url = Helpers.GetUrlFromObject(Of Object)(Nothing, methodPath)
-            Dim Response = Await AsyncMethods.WebRequest.GetAsync(url, New AsyncMethods.WebRequest.Options())
+            Dim Response = Await AsyncMethods.WebRequest.modRequest.GetAsync(url, New AsyncMethods.WebRequest.Options())
 
             If (Response.Result.StatusCode = System.Net.HttpStatusCode.OK) Then
                 Dim licences = JsonConvert.DeserializeObject(Of List(Of LicenseModel))(Response.Body)

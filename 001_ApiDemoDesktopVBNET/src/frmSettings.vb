@@ -1,4 +1,4 @@
-Imports Api.DemoDesktopVB.NET.AsyncMethods.WebRequest
+Imports AsyncMethods.WebRequest
 Imports Microsoft.Win32
 
 Public Class frmSettings

@@ -210,7 +210,7 @@ public class Helpers
                             Formatting = Formatting.Indented,
                             Converters = new List<JsonConverter>
         {
-            new Api.DemoDesktopCSharp.Shared.JsonSerializerConverter()
+            new Api.DemoDesktopVB.NET.JsonSerializerConverter()
         }
                         };
 

@@ -64,12 +64,12 @@ namespace AsyncMethods.WebRequest
         }
 
         /// <summary>
-        /// Buffers the whole body into memory. The response stream is never disposed here.
+        /// Buffers the whole body into memory and disposes the response stream.
         /// </summary>
         static byte[] GetBytes(HttpWebResponse response)
         {
             byte[] res;
-            Stream stream = response.GetResponseStream();
+            using (Stream stream = response.GetResponseStream())
             using (MemoryStream ms = new MemoryStream())
             {
                 stream.CopyTo(ms);

@@ -1,0 +1,9 @@
+// The stand-in for the Back end Web API: the File area.
+namespace BackEnd;
+
+public static class FilesEndpoints
+{
+    public static void MapFiles(this RouteGroupBuilder api)
+    {
+    }
+}
