@@ -89,7 +89,7 @@ Public Class ctrCRMSave
                   .fields = PropertyCardFieldsParameters
                 }
 
-                Dim res = Await Helpers.GetResponse(Of Object)(createParameters, "PropertyCard/CreateCase", "", True)
+                Dim res = Await Helpers.GetResponse(Of Object)(createParameters, "PropertyCard/CreateCRM", "", True)
 
                 If (res.ResultInsert IsNot Nothing) Then
                     Dim resultJSON = Await res.ResultInsert.Content.ReadAsStringAsync

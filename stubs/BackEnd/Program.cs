@@ -36,6 +36,7 @@ var api = app.MapGroup("/api");
 api.MapAuthentication();
 api.MapObjects();
 api.MapPropertyCard();
+api.MapCreateAndUpdate();
 api.MapBom();
 api.MapFiles();
 api.MapTasks();
