@@ -54,7 +54,9 @@ public static class CreateAndUpdateEndpoints
         {
             ObjectId = obj.Id,
             RecordId = records.Count == 0 ? 1 : records.Max(r => r.RecordId) + 1,
-            RecordGuid = Guid.NewGuid().ToString()
+            RecordGuid = Guid.NewGuid().ToString(),
+            CreatedBy = user,
+            CreatedDate = DateTime.Now
         };
         foreach (var (field, value) in values)
             record.Fields.Add(new FieldValue { SystemName = field.SystemName, SystemDescription = field.DisplayName, Value = value });
