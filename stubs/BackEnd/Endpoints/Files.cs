@@ -38,13 +38,13 @@ public static class FilesEndpoints
                     : Fail(ctx, 404, $"Object {objectId} not found");
         });
 
+        // The versions of the record's primary file.
         api.MapGet("File/FileVersion", (HttpContext ctx) =>
         {
             long objectId = Input.QueryLong(ctx, "object_id") ?? 0, recordId = Input.QueryLong(ctx, "record_id") ?? 0;
             lock (Store.Lock)
-                return Results.Json(Store.Data.Files.Where(f => f.ObjectId == objectId && f.RecordId == recordId)
-                    .GroupBy(f => f.Version).OrderBy(g => g.Key)
-                    .Select(g => new { version = g.Key, revision = (g.FirstOrDefault(f => f.IsPrimary) ?? g.First()).Revision }).ToList());
+                return Results.Json(Store.Data.Files.Where(f => f.ObjectId == objectId && f.RecordId == recordId && f.IsPrimary)
+                    .OrderBy(f => f.Version).Select(f => new { version = f.Version, revision = f.Revision }).ToList());
         });
 
         api.MapGet("File/ExportTemplates", (HttpContext ctx) =>
