@@ -1,7 +1,7 @@
 ''' <summary>Property Card and Tasks operations, through their panels in frmMain, against stubs/BackEnd.</summary>
 Public Class PropertyCardTests
     Const Doc1 = "3f2a9c1e-0d4b-4c1a-9a51-1b6f0e2d7a01", Doc2 = "3f2a9c1e-0d4b-4c1a-9a51-1b6f0e2d7a02"
-    Const Doc3 = "3f2a9c1e-0d4b-4c1a-9a51-1b6f0e2d7a03", Prt10 = "7c1d2e3f-4a5b-4c6d-8e9f-0a1b2c3d4e10"
+    Const Doc3 = "3f2a9c1e-0d4b-4c1a-9a51-1b6f0e2d7a03", Prt11 = "7c1d2e3f-4a5b-4c6d-8e9f-0a1b2c3d4e11"
 
     ''' <summary>Sets the panel's numeric boxes, clicks Execute and waits for the JSON tab to fill.</summary>
     Private Shared Function Execute(panel As Control, ParamArray values As Object()) As String
@@ -117,11 +117,12 @@ Public Class PropertyCardTests
     Public Sub CheckOutMarksTheRecordAndItsBomChildrenToTheLevel()
         Run(Sub()
                 Dim main = Login()
-                Assert.Equal("Checked out PRT-1000, PRT-1001.", Check(main, "Check Out", 2, Prt10, 2))
-                Assert.Equal("Checked out by admin", RecordState(main, 2, 11))
-                Assert.Equal("Checked in", RecordState(main, 2, 12))
-                Assert.Equal("PRT-1000 is already checked out by admin.", Check(main, "Check Out", 2, Prt10, 3))
-                Assert.Equal("Checked in PRT-1000, PRT-1001.", Check(main, "Check In", 2, Prt10, 3))
+                ' In the data file PRT-1001 holds PRT-1002, which PRT-1000 (not walked from here) holds too.
+                Assert.Equal("Checked out PRT-1001, PRT-1002.", Check(main, "Check Out", 2, Prt11, 2))
+                Assert.Equal("Checked out by admin", RecordState(main, 2, 12))
+                Assert.Equal("Checked in", RecordState(main, 2, 10))
+                Assert.Equal("PRT-1001 is already checked out by admin.", Check(main, "Check Out", 2, Prt11, 3))
+                Assert.Equal("Checked in PRT-1001, PRT-1002.", Check(main, "Check In", 2, Prt11, 3))
             End Sub)
     End Sub
 
