@@ -155,7 +155,7 @@ public static class ObjectsEndpoints
             {
                 matches = AdvancedSearch.Parse(Input.Query(ctx, "fields"), Input.Query(ctx, "conditions"));
             }
-            catch (Exception ex) when (ex is FormatException || ex is JsonException)
+            catch (FormatException ex)
             {
                 return Results.Json(new { Success = false, Message = ex.Message }, statusCode: 400);
             }
@@ -514,7 +514,10 @@ public static class AdvancedSearch
         var values = new Dictionary<string, List<string>>(StringComparer.OrdinalIgnoreCase);
         if (!string.IsNullOrWhiteSpace(fields))
         {
-            if (JsonNode.Parse(fields) is not JsonArray array) throw new FormatException("fields must be a JSON array such as [{\"part_number\":\"DOC\"}].");
+            JsonNode parsed;
+            try { parsed = JsonNode.Parse(fields); }
+            catch (JsonException) { throw new FormatException("fields is not valid JSON; write it like [{\"part_number\":\"DOC\"}]."); }
+            if (parsed is not JsonArray array) throw new FormatException("fields must be a JSON array such as [{\"part_number\":\"DOC\"}].");
             foreach (var item in array)
             {
                 if (item is not JsonObject obj) throw new FormatException("Each item of fields must be an object such as {\"part_number\":\"DOC\"}.");
