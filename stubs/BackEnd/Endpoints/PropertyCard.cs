@@ -6,11 +6,11 @@ namespace BackEnd;
 public partial class Store
 {
     /// <summary>The tabs of the objects' cards.</summary>
-    public List<Section> Sections { get; set; } = new();
+    public List<CardTab> CardTabs { get; set; } = new();
 }
 
 /// <summary>A tab of an object's card, holding some of its field groups.</summary>
-public class Section
+public class CardTab
 {
     public int Id { get; set; }
     public int ObjectId { get; set; }
@@ -58,7 +58,7 @@ public static class PropertyCardEndpoints
         {
             long objectId = Input.QueryLong(ctx, "object_id") ?? 0;
             lock (Store.Lock)
-                return Results.Json(Store.Data.Sections.Where(s => s.ObjectId == objectId)
+                return Results.Json(Store.Data.CardTabs.Where(s => s.ObjectId == objectId)
                     .Select(s => new { property_tab_id = s.Id, display_name = s.DisplayName, type_id = s.TypeId }).ToList());
         });
 
@@ -208,7 +208,7 @@ public static class PropertyCardEndpoints
     static IResult Card(long objectId, long groupId, Record record, long tabId = -1)
     {
         var obj = Store.Data.Objects.FirstOrDefault(o => o.Id == objectId);
-        var tab = Store.Data.Sections.FirstOrDefault(s => s.ObjectId == objectId && s.Id == tabId);
+        var tab = Store.Data.CardTabs.FirstOrDefault(s => s.ObjectId == objectId && s.Id == tabId);
         var groups = obj == null ? new List<FieldGroup>() : obj.FieldGroups.Where(g => (groupId <= 0 || g.Id == groupId) && (tabId <= 0 || tab != null && tab.GroupIds.Contains(g.Id))).ToList();
         return Results.Json(groups.Select(g => new
         {
