@@ -124,7 +124,8 @@ Public Class ObjectsTests
         Run(Sub()
                 Dim panel = Execute(Open("Object Records Advanced Search"), "numObjectId", 1,
                                     "txtSearchFor", "[{""part_number"":""0001""},{""description"":""manual""}]", "txtSearchIn", "part_number or description")
-                Assert.Equal({"1", "3"}, Column(panel, "grvObjects", "record_id"))
+                ' Of the data file's records 1 to 3 (other tests may add records after them).
+                Assert.Equal({"1", "3"}, Column(panel, "grvObjects", "record_id").Where(Function(id) CInt(id) <= 3))
             End Sub)
     End Sub
 
@@ -132,7 +133,8 @@ Public Class ObjectsTests
     Public Sub AdvancedSearchRulesNotWithoutConditionsAndMistakes()
         Run(Sub()
                 Dim panel = Execute(Open("Object Records Advanced Search"), "numObjectId", 1, "txtSearchFor", "[{""description"":""report""}]", "txtSearchIn", "not description")
-                Assert.Equal({"1", "3"}, Column(panel, "grvObjects", "record_id"))
+                ' Of the data file's records 1 to 3 (other tests may add records after them).
+                Assert.Equal({"1", "3"}, Column(panel, "grvObjects", "record_id").Where(Function(id) CInt(id) <= 3))
                 ' Without conditions every field must match.
                 Execute(panel, "txtSearchFor", "[{""description"":""report""},{""part_number"":""0003""}]", "txtSearchIn", "")
                 Assert.Empty(Column(panel, "grvObjects", "record_id"))
@@ -263,10 +265,10 @@ Public Class ObjectsTests
                 Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "rel-" & Guid.NewGuid().ToString("N") & ".txt")
                 Dim name = IO.Path.GetFileName(path)
                 IO.File.WriteAllText(path, "one")
-                AddFile(main, 2, path)
+                AddFile(main, 3, path)
                 IO.File.WriteAllText(path, "two")
-                AddFile(main, 2, path)
-                Dim panel = Execute(Open(main, "Related Files"), "numObjectId", 1, "numRecordId", 2, "cmbShowAll", "false")
+                AddFile(main, 3, path)
+                Dim panel = Execute(Open(main, "Related Files"), "numObjectId", 1, "numRecordId", 3, "cmbShowAll", "false")
                 Assert.Contains(name, Paths(panel))
                 Assert.DoesNotContain(name & "/" & name & " (version 1)", Paths(panel))
                 Execute(panel, "cmbShowAll", "true")

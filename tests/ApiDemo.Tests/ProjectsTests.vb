@@ -64,7 +64,7 @@ Public Class ProjectsTests
                 SetIds(panel, "numRecordId", 1, "numStageId", 3)
                 Assert.Equal("Stage 3 was not found in project 3/1.", Send(panel, "txtUserIds", "1"))
                 SetIds(panel, "numStageId", 1)
-                Assert.Equal("User 7 was not found.", Send(panel, "txtUserIds", "2,7"))
+                Assert.Equal("User 9999 was not found.", Send(panel, "txtUserIds", "2,9999"))
                 Assert.Contains("format", Send(panel, "txtUserIds", "2,x"))
             End Sub)
     End Sub
@@ -76,7 +76,7 @@ Public Class ProjectsTests
                 SetIds(panel, "numObjectId", 3, "numRecordId", 1, "numStageId", 2, "numChildObjectId", 2)
                 Assert.Equal("2 deliverable(s) added to stage 2.", Send(panel, "txtRecordIds", "10,11"))
                 Assert.Equal("Record 2/11 is already a deliverable of stage 2.", Send(panel, "txtRecordIds", "11"))
-                Assert.Equal("Record 2/99 was not found.", Send(panel, "txtRecordIds", "99"))
+                Assert.Equal("Record 2/9999 was not found.", Send(panel, "txtRecordIds", "9999"))
             End Sub)
     End Sub
 

@@ -98,7 +98,7 @@ Public Class PropertyCardTests
                 Assert.Equal("DOC-0001.txt", row("file_name"))
                 Assert.Equal(New DateTime(2024, 3, 1, 10, 0, 0), row("uploaded_date"))
                 Assert.Equal(New DateTime(2024, 3, 8, 10, 0, 0), row("last_modified"))
-                Assert.Contains("has no files", Execute(panel, "numRecordId", 3))
+                Assert.Contains("has no files", Execute(panel, "numObjectId", 2, "numRecordId", 12))
             End Sub)
     End Sub
 
