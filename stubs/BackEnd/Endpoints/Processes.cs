@@ -56,9 +56,8 @@ public static class ProcessesEndpoints
             }
         });
 
-        // The second parameter keeps these lambdas from binding as a RequestDelegate, which would drop the reply.
-        api.MapPost("Processes/AddAffectedItemsInProcess", async (HttpContext ctx, CancellationToken _) => await Items(ctx, true));
-        api.MapPost("Processes/RemoveAffectedItemsInProcess", async (HttpContext ctx, CancellationToken _) => await Items(ctx, false));
+        api.MapPost("Processes/AddAffectedItemsInProcess", Task<IResult> (HttpContext ctx) => Items(ctx, true));
+        api.MapPost("Processes/RemoveAffectedItemsInProcess", Task<IResult> (HttpContext ctx) => Items(ctx, false));
     }
 
     static Process Find(long objectId, long recordId) =>

@@ -80,11 +80,10 @@ public static class ProjectsEndpoints
             }
         });
 
-        // The second parameter keeps these lambdas from binding as a RequestDelegate, which would drop the reply.
-        api.MapPost("Projects/AddResourcesInProjectStage", async (HttpContext ctx, CancellationToken _) => await Resources(ctx, true));
-        api.MapPost("Projects/RemoveResourcesInProjectStage", async (HttpContext ctx, CancellationToken _) => await Resources(ctx, false));
-        api.MapPost("Projects/AddDeliverablesToProjectStage", async (HttpContext ctx, CancellationToken _) => await Deliverables(ctx, true));
-        api.MapPost("Projects/RemoveDeliverablesToProjectStage", async (HttpContext ctx, CancellationToken _) => await Deliverables(ctx, false));
+        api.MapPost("Projects/AddResourcesInProjectStage", Task<IResult> (HttpContext ctx) => Resources(ctx, true));
+        api.MapPost("Projects/RemoveResourcesInProjectStage", Task<IResult> (HttpContext ctx) => Resources(ctx, false));
+        api.MapPost("Projects/AddDeliverablesToProjectStage", Task<IResult> (HttpContext ctx) => Deliverables(ctx, true));
+        api.MapPost("Projects/RemoveDeliverablesToProjectStage", Task<IResult> (HttpContext ctx) => Deliverables(ctx, false));
     }
 
     static Project Find(long objectId, long recordId) =>
