@@ -53,7 +53,7 @@ Public Class SimpleFormTests
 
     ''' <summary>The stand-in's data file, found from the test assembly's folder.</summary>
     Public Shared Function DataFile() As String
-        Dim folder = New IO.DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        Dim folder = New IO.FileInfo(GetType(SimpleFormTests).Assembly.Location).Directory
         Do Until IO.File.Exists(IO.Path.Combine(folder.FullName, "stubs", "BackEnd", "data.json"))
             folder = folder.Parent
         Loop
