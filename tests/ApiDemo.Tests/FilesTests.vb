@@ -11,14 +11,14 @@ Public Class FilesTests
     Const Notes = "notes.md=# Notes" & vbLf & "Changed the hole pattern in issue B."
 
     ''' <summary>Fills the download panel, runs it, and returns the folder it wrote to: the object's
-    ''' folder from File/FilePath, joined with "\" as the client does (on Linux, one name).</summary>
+    ''' folder from File/FilePath, under the chosen location (MONO_IOMAP maps the client's "\").</summary>
     Private Function Download(panel As Control, zipped As Boolean) As String
         Dim location = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
         Find(Of TextBox)(panel, "txtLocation").Text = location
         Find(Of CheckBox)(panel, "chkZipped").Checked = zipped
         Click(panel, "btnExecute")
         Assert.True(WaitFor(Function() Find(Of RichTextBox)(panel, "txtJSON").Text = "OK"), String.Join("|", Messages))
-        Return location & "\1"
+        Return Path.Combine(location, "1")
     End Function
 
     ''' <summary>"name=content" of each file in the folder, or of each entry of the zip.</summary>
