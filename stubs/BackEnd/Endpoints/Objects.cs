@@ -82,6 +82,13 @@ public partial class StoredFile
 
 public static class ObjectsEndpoints
 {
+    /// <summary>Puts the record first in the user's recent records: opening, checking out or in.</summary>
+    public static void Used(string user, Record r)
+    {
+        Store.Data.Recents.RemoveAll(i => i.UserName == user && i.ObjectId == r.ObjectId && i.RecordId == r.RecordId);
+        Store.Data.Recents.Insert(0, new RecentItem { UserName = user, ObjectId = r.ObjectId, RecordId = r.RecordId });
+    }
+
     public static void MapObjects(this RouteGroupBuilder api)
     {
         api.MapGet("Objects/Modules", () =>
@@ -172,13 +179,8 @@ public static class ObjectsEndpoints
             lock (Store.Lock)
             {
                 var found = Store.Data.Records.Where(r => r.ObjectId == objectId && r.RecordId == recordId).ToList();
-                // Opening a record puts it first in the user's recent records.
                 if (found.Count > 0)
-                {
-                    string user = Input.User(ctx);
-                    Store.Data.Recents.RemoveAll(i => i.UserName == user && i.ObjectId == objectId && i.RecordId == recordId);
-                    Store.Data.Recents.Insert(0, new RecentItem { UserName = user, ObjectId = (int)objectId, RecordId = (int)recordId });
-                }
+                    Used(Input.User(ctx), found[0]);
                 return Page(found, 1, 100, true);
             }
         });

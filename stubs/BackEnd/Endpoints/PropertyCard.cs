@@ -184,6 +184,8 @@ public static class PropertyCardEndpoints
             if (!checkOut) (r.VersionCreatedBy, r.VersionCreatedDate) = (user, DateTime.Now);
             changed.Add(r);
         }
+        foreach (var r in Enumerable.Reverse(changed))
+            ObjectsEndpoints.Used(user, r);
         return Reply.Done((checkOut ? "Checked out " : "Checked in ") + string.Join(", ", changed.Select(Name)) + ".");
     }
 
