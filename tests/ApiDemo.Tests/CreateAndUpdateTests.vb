@@ -51,6 +51,10 @@ Public Class CreateAndUpdateTests
                 Dim message = Save(main, operation, objectId, groupId, "part_number", "NEW-" & objectId, "description", "Made by " & operation)
                 Assert.Matches("^" & kind & " \d+ \(.{36}\) was created in " & objectName & "\.$", message)
                 Assert.Equal("Made by " & operation, Saved(main, objectId, NewGuid(message), "description"))
+                ' Object Records and Record Information show the new record too.
+                Assert.Contains(NewGuid(message), Execute(Open(main, "Object Records"), "numObjectId", objectId))
+                Dim recordId = CInt(Regex.Match(message, "^\w+ (\d+)").Groups(1).Value)
+                Assert.Contains("NEW-" & objectId, Execute(Open(main, "Record Information"), "numObjectId", objectId, "numRecordId", recordId))
             End Sub)
     End Sub
 

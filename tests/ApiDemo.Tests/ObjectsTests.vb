@@ -17,11 +17,6 @@ Public Class ObjectsTests
         Return panel
     End Function
 
-    Private Shared Function Column(panel As Control, grid As String, name As String) As String()
-        Dim view = Find(Of DataGridView)(panel, grid)
-        Return view.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(name).Value.ToString())).ToArray()
-    End Function
-
     ''' <summary>Every node of the tree as "parent/child" paths.</summary>
     Private Shared Function Paths(panel As Control) As String()
         Dim all As New List(Of String)

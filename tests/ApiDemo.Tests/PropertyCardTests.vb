@@ -3,22 +3,6 @@ Public Class PropertyCardTests
     Const Doc1 = "3f2a9c1e-0d4b-4c1a-9a51-1b6f0e2d7a01", Doc2 = "3f2a9c1e-0d4b-4c1a-9a51-1b6f0e2d7a02"
     Const Doc3 = "3f2a9c1e-0d4b-4c1a-9a51-1b6f0e2d7a03", Prt11 = "7c1d2e3f-4a5b-4c6d-8e9f-0a1b2c3d4e11"
 
-    ''' <summary>Sets the panel's numeric boxes, clicks Execute and waits for the JSON tab to fill.</summary>
-    Private Shared Function Execute(panel As Control, ParamArray values As Object()) As String
-        For i = 0 To values.Length - 1 Step 2
-            Find(Of NumericUpDown)(panel, CStr(values(i))).Value = CDec(values(i + 1))
-        Next
-        Click(panel, "btnExecute")
-        Assert.True(WaitFor(Function() Find(Of RichTextBox)(panel, "txtJSON").Text <> ""), "No answer shown.")
-        Return Find(Of RichTextBox)(panel, "txtJSON").Text
-    End Function
-
-    ''' <summary>The values of one column of the grid's table.</summary>
-    Private Shared Function Column(panel As Control, grid As String, name As String) As String()
-        Dim table = DirectCast(Find(Of DataGridView)(panel, grid).DataSource, DataTable)
-        Return table.Rows.Cast(Of DataRow)().Select(Function(r) Convert.ToString(r(name))).ToArray()
-    End Function
-
     ''' <summary>Fills a check-out/in panel and returns the message that its click brings up.</summary>
     Private Shared Function Check(main As frmMain, operation As String, objectId As Integer, guid As String, level As Integer) As String
         Dim panel = Open(main, operation)

@@ -107,6 +107,24 @@ Public Module Ui
         Find(Of Button)(parent, name).PerformClick()
     End Sub
 
+    ''' <summary>Sets the named inputs (a number for a NumericUpDown, else the text), clicks Execute and returns what the JSON tab shows.</summary>
+    Public Function Execute(panel As Control, ParamArray inputs() As Object) As String
+        For i = 0 To inputs.Length - 1 Step 2
+            Dim input = Find(Of Control)(panel, CStr(inputs(i)))
+            If TypeOf input Is NumericUpDown Then DirectCast(input, NumericUpDown).Value = CDec(inputs(i + 1)) Else input.Text = CStr(inputs(i + 1))
+        Next
+        Dim json = Find(Of RichTextBox)(panel, "txtJSON")
+        json.Clear()
+        Click(panel, "btnExecute")
+        Assert.True(WaitFor(Function() json.Text <> ""), "No reply was shown.")
+        Return json.Text
+    End Function
+
+    ''' <summary>The values of one column of the grid, as text.</summary>
+    Public Function Column(panel As Control, grid As String, name As String) As String()
+        Return Find(Of DataGridView)(panel, grid).Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) Convert.ToString(r.Cells(name).Value)).ToArray()
+    End Function
+
     ''' <summary>Shows frmLogin with the stand-in's address saved, as a user who has done Settings.</summary>
     Public Function ShowLogin() As frmLogin
         g_address = BackEndUrl
