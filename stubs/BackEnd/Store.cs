@@ -1,6 +1,8 @@
 // The stand-in for the Back end Web API: its one in-memory store, filled from data.json. Each
 // area adds its own lists to the partial Store class in its Endpoints file.
+using System.Text;
 using System.Text.Json;
+using System.Text.Json.Serialization;
 using System.Text.Json.Nodes;
 
 namespace BackEnd;
@@ -113,8 +115,12 @@ public partial class StoredFile
     public bool IsPrimary { get; set; }
     public string UserName { get; set; }
     public DateTime UploadedDate { get; set; }
-    /// <summary>The file's bytes as text.</summary>
+    /// <summary>The text of a file of the data file.</summary>
     public string Content { get; set; }
+    byte[] bytes;
+    /// <summary>The file's bytes: an upload's as it was sent, a data file's text as UTF-8.</summary>
+    [JsonIgnore]
+    public byte[] Bytes { get => bytes ??= Encoding.UTF8.GetBytes(Content ?? ""); set => bytes = value; }
 }
 
 /// <summary>A BOM line: the child record under the parent record, in one BOM configuration.</summary>

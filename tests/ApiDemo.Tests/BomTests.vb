@@ -122,25 +122,37 @@ Public Class BomTests
     End Sub
 
     <Fact>
-    Public Sub WhereUsedTopLevelsWalksTwoLevelsUp()
+    Public Sub WhereUsedTopLevelsWalksUpAndExpandingLoadsTheLevelAbove()
         Run(Sub()
                 Dim panel = Open("Where Used (Top Levels)")
                 SetNum(panel, "numObjectId", 2) : SetNum(panel, "numRecordId", 12)
                 Json(panel)
                 Dim tree = Find(Of TreeView)(panel, "treeResult")
                 Assert.Equal({"PRT-1000 - (Frame assembly)", "PRT-1001 - (Side plate)"}, tree.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
-                Assert.Equal("PRT-1000 - (Frame assembly)", tree.Nodes(1).Nodes(0).Text)
+                Dim frame = tree.Nodes(1).Nodes(0)
+                Assert.Equal("PRT-1000 - (Frame assembly)", frame.Text)
+                Assert.Empty(frame.Nodes(0).Nodes.Cast(Of TreeNode)())
+                ' Expanding PRT-1000 asks for its parents by its key, and the line above PRT-1003 appears.
+                frame.Expand()
+                Assert.True(WaitFor(Function() frame.Nodes.Count > 0 AndAlso frame.Nodes(0).Nodes.Count > 0), String.Join("|", Messages))
+                Assert.Equal("PRT-1004 - (Press line)", frame.Nodes(0).Nodes(0).Text)
             End Sub)
     End Sub
 
     <Fact>
-    Public Sub WhereUsedSingleLevelFromAParentKey()
+    Public Sub WhereUsedSingleLevelFromAParentKeyAndExpandingLoadsTheLevelAbove()
         Run(Sub()
                 Dim panel = Open("Where Used (Single Level)")
                 SetNum(panel, "numObjectId", 2) : SetNum(panel, "numRecordId", 12)
                 Find(Of TextBox)(panel, "txtKey").Text = "4"
                 Json(panel)
-                Assert.Equal({"PRT-1000 - (Frame assembly)"}, Find(Of TreeView)(panel, "treeResult").Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
+                Dim tree = Find(Of TreeView)(panel, "treeResult")
+                Assert.Equal({"PRT-1000 - (Frame assembly)"}, tree.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
+                Dim frame = tree.Nodes(0)
+                Assert.Empty(frame.Nodes(0).Nodes.Cast(Of TreeNode)())
+                frame.Expand()
+                Assert.True(WaitFor(Function() frame.Nodes.Count > 0 AndAlso frame.Nodes(0).Nodes.Count > 0), String.Join("|", Messages))
+                Assert.Equal("PRT-1004 - (Press line)", frame.Nodes(0).Nodes(0).Text)
             End Sub)
     End Sub
 

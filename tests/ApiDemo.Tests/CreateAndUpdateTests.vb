@@ -87,8 +87,8 @@ Public Class CreateAndUpdateTests
         Run(Sub()
                 Dim main = Login()
                 Dim guid = NewGuid(Save(main, "Create Record", objectId, objectId * 100 + 1, "part_number", "UPD-" & objectId))
-                ' Get Fields fills Values with the saved values, which Execute sends again.
-                Dim message = Save(main, operation, objectId, guid, "description", "Changed")
+                ' Get Fields fills Values with the saved values, which Execute sends again; the guid's case does not matter.
+                Dim message = Save(main, operation, objectId, guid.ToUpperInvariant(), "description", "Changed")
                 Assert.Matches("^" & kind & " \d+ of " & objectName & " was updated \(2 fields\)\.$", message)
                 Assert.Equal("Changed", Saved(main, objectId, guid, "description"))
                 Assert.Equal("UPD-" & objectId, Saved(main, objectId, guid, "part_number"))

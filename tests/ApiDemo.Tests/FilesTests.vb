@@ -79,6 +79,32 @@ Public Class FilesTests
     End Sub
 
     <Fact>
+    Public Sub PrimaryFileGivesBackTheBinaryFileThatCreateDocumentSent()
+        Run(Sub()
+                Dim main = Login()
+                Dim png = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".png")
+                Using image As New Drawing.Bitmap(2, 2)
+                    image.SetPixel(0, 0, Drawing.Color.Red)
+                    image.Save(png, Drawing.Imaging.ImageFormat.Png)
+                End Using
+                Dim create = Open(main, "Create Document")
+                Find(Of TextBox)(create, "textBox1").Text = png
+                Find(Of NumericUpDown)(create, "numObjectId").Value = 1
+                Find(Of NumericUpDown)(create, "numRecordId").Value = 101
+                Dim grid = Find(Of DataGridView)(create, "grdResult")
+                Click(create, "BtnGetFields")
+                Assert.True(WaitFor(Function() grid.Rows.Count > 0))
+                grid.Rows(0).Cells("Values").Value = "DOC-PNG"
+                Dim recordId = Text.RegularExpressions.Regex.Match(ClickForMessage(create, "btnExecute"), "^Document (\d+) ").Groups(1).Value
+
+                Dim panel = Open(main, "Primary File")
+                Find(Of NumericUpDown)(panel, "numObjectId").Value = 1
+                Find(Of TextBox)(panel, "txtRecordIds").Text = recordId
+                Assert.Equal(File.ReadAllBytes(png), File.ReadAllBytes(Path.Combine(Download(panel, False), Path.GetFileName(png))))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PrimaryFileTakesTheGivenVersionKeepsTheZipAndReportsMistakes()
         Run(Sub()
                 Dim panel = Open("Primary File")

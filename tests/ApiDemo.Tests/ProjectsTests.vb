@@ -111,6 +111,38 @@ Public Class ProjectsTests
     End Sub
 
     <Fact>
+    Public Sub CreateProjectWithATemplateMakesItsStagesWhichTakeResources()
+        Run(Sub()
+                Dim main = Login()
+                Dim create = Open(main, "Create Project")
+                SetIds(create, "numObjectId", 3, "numRecordId", 301, "numTemplateId", 1)
+                Dim grid = Find(Of DataGridView)(create, "grdResult")
+                Click(create, "BtnGetFields")
+                Assert.True(WaitFor(Function() grid.Rows.Count > 0))
+                grid.Rows(0).Cells("Values").Value = "PRJ-T1"
+                Dim message = ClickForMessage(create, "btnExecute")
+                Assert.EndsWith(" with the stages of Standard project.", message)
+                Dim recordId = CInt(Text.RegularExpressions.Regex.Match(message, "^Project (\d+) ").Groups(1).Value)
+
+                Dim panel = Open(main, "Project Stages")
+                SetIds(panel, "numObjectId", 3, "numRecordId", recordId)
+                Click(panel, "btnExecute")
+                Assert.True(WaitFor(Function() Find(Of RichTextBox)(panel, "txtJSON").Text <> ""))
+                Dim table = DirectCast(Find(Of DataGridView)(panel, "grdResult").DataSource, DataTable)
+                Assert.Equal({"Design", "Build", "Test"}, table.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r("description"))))
+
+                Dim stageId = CInt(table.Rows(0)("stageid"))
+                Dim resources = Open(main, "Add Resources")
+                SetIds(resources, "numObjectId", 3, "numRecordId", recordId, "numStageId", stageId)
+                Assert.Equal($"1 resource(s) added to stage {stageId}.", Send(resources, "txtUserIds", "2"))
+
+                ' Template 3 is a template of the processes.
+                SetIds(create, "numTemplateId", 3)
+                Assert.Equal("Template 3 was not found for object 3 (Projects).", ClickForMessage(create, "btnExecute"))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ProjectTemplatesListsTheObjectsTemplates()
         Run(Sub()
                 Dim panel = Open("Project Templates")

@@ -60,6 +60,9 @@ Public Class PropertyCardTests
                 Assert.Equal({"DOC-0003"}, Column(panel, "grdResult", "part_number"))
                 Assert.Equal({"jdoe"}, Column(panel, "grdResult", "created_by"))
                 Assert.Equal(New DateTime(2026, 1, 7, 10, 0, 0), DirectCast(Find(Of DataGridView)(panel, "grdResult").DataSource, DataTable).Rows(0)("record_created_date"))
+                Execute(panel, "numObjectId", 3, "numRecordId", 1)
+                Assert.Equal({"admin"}, Column(panel, "grdResult", "created_by"))
+                Assert.Equal(New DateTime(2026, 1, 12, 9, 0, 0), DirectCast(Find(Of DataGridView)(panel, "grdResult").DataSource, DataTable).Rows(0)("record_created_date"))
             End Sub)
     End Sub
 

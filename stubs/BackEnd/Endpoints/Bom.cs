@@ -184,25 +184,18 @@ public static class BomEndpoints
             }
         });
 
+        // Three levels of the record's parents: one more than the panel shows as its last level.
         api.MapGet("BOM/WhereUsed", (HttpContext ctx) =>
         {
             int objectId = (int)(Input.QueryLong(ctx, "object_id") ?? 0), recordId = (int)(Input.QueryLong(ctx, "record_id") ?? 0);
             int version = (int)(Input.QueryLong(ctx, "version") ?? -100);
             lock (Store.Lock)
-            {
-                var rows = new List<object>();
-                foreach (var (line, key) in Parents(objectId, recordId, version, ""))
-                {
-                    rows.Add(WhereUsedRow(line, key, "", 1));
-                    foreach (var (up, upKey) in Parents(line.ParentObjectId, line.ParentRecordId, version, key))
-                        rows.Add(WhereUsedRow(up, upKey, key, 2));
-                }
-                return Results.Json(rows);
-            }
+                return Results.Json(WhereUsedRows(objectId, recordId, version, "", 1, 3));
         });
 
-        // One level of parents of the row that the key names (a path of config instance ids that
-        // starts at the given record).
+        // Two levels of parents above the row that the key names (a path of config instance ids
+        // that starts at the given record): one more than the panels show, so that their rows
+        // have children to expand.
         api.MapGet("BOM/WhereUsedFromParentKey", (HttpContext ctx) =>
         {
             int objectId = (int)(Input.QueryLong(ctx, "object_id") ?? 0), recordId = (int)(Input.QueryLong(ctx, "record_id") ?? 0);
@@ -215,7 +208,7 @@ public static class BomEndpoints
                     && path.Zip(path.Skip(1)).All(p => p.Second.ChildObjectId == p.First.ParentObjectId && p.Second.ChildRecordId == p.First.ParentRecordId);
                 if (!chained) return Results.Json(Array.Empty<object>());
                 var last = path[^1];
-                return Results.Json(Parents(last.ParentObjectId, last.ParentRecordId, version, key).Select(p => WhereUsedRow(p.line, p.key, key, path.Count + 1)).ToList());
+                return Results.Json(WhereUsedRows(last.ParentObjectId, last.ParentRecordId, version, key, path.Count + 1, 2));
             }
         });
 
@@ -486,6 +479,19 @@ public static class BomEndpoints
         S.BomLines.Where(l => !l.IsTextLine && l.ChildObjectId == objectId && l.ChildRecordId == recordId
                 && l.Version == (version < 0 ? Latest(l.ParentObjectId, l.ParentRecordId) : version))
             .Select(l => (l, key == "" ? l.ConfigInstanceId.ToString() : key + "." + l.ConfigInstanceId)).ToList();
+
+    /// <summary>The where-used rows of the record, from the level given, levels deep: each parent before its own parents.</summary>
+    static List<object> WhereUsedRows(int objectId, int recordId, int version, string pKey, long level, int levels)
+    {
+        var rows = new List<object>();
+        if (levels > 0)
+            foreach (var (line, key) in Parents(objectId, recordId, version, pKey))
+            {
+                rows.Add(WhereUsedRow(line, key, pKey, level));
+                rows.AddRange(WhereUsedRows(line.ParentObjectId, line.ParentRecordId, version, key, level + 1, levels - 1));
+            }
+        return rows;
+    }
 
     /// <summary>The parent of a where-used line, in the shape of BomGridViewModel.</summary>
     static object WhereUsedRow(BomLine line, string key, string pKey, long level)

@@ -1,7 +1,6 @@
 // The stand-in for the Back end Web API: the Create and Update calls of the PropertyCard area.
-// A create adds a record (a document also its file) to the store; an update changes the given
+// A create adds a record (a document also its file, a project its stages) to the store; an update changes the given
 // fields of a record found by its guid.
-using System.Text;
 using System.Text.Json.Nodes;
 
 namespace BackEnd;
@@ -41,6 +40,12 @@ public static class CreateAndUpdateEndpoints
         var values = ReadFields(body, obj, out refusal);
         if (values == null) return Reply.Refused(refusal);
 
+        // A project takes the stages of its template; a template id of 0 or less means none.
+        long templateId = Number(Get(body, "template_id")) ?? -1;
+        var template = Store.Data.ProjectTemplates.FirstOrDefault(t => t.ObjectId == obj.Id && t.TemplateId == templateId);
+        if (name == "Project" && templateId > 0 && template == null)
+            return Reply.Refused($"Template {templateId} was not found for object {obj.Id} ({obj.DisplayName}).");
+
         byte[] file = null;
         string fileName = Get(body, "file_name")?.ToString();
         if (name == "Document" && !string.IsNullOrEmpty(fileName))
@@ -62,7 +67,18 @@ public static class CreateAndUpdateEndpoints
             record.Fields.Add(new FieldValue { SystemName = field.SystemName, SystemDescription = field.DisplayName, Value = value });
         records.Add(record);
 
-        string withFile = "";
+        string withFile = "", withStages = "";
+        if (name == "Project")
+        {
+            long stageId = Store.Data.Projects.SelectMany(p => p.Stages).Select(s => s.StageId).DefaultIfEmpty(0).Max();
+            Store.Data.Projects.Add(new Project
+            {
+                ObjectId = obj.Id,
+                RecordId = record.RecordId,
+                Stages = (template?.Stages ?? new()).Select(s => new ProjectStage { StageId = ++stageId, Description = s }).ToList()
+            });
+            if (template != null) withStages = $" with the stages of {template.TemplateName}";
+        }
         if (file != null)
         {
             var files = Store.Data.Files;
@@ -75,11 +91,11 @@ public static class CreateAndUpdateEndpoints
                 IsPrimary = true,
                 UserName = user,
                 UploadedDate = DateTime.Now,
-                Content = Encoding.UTF8.GetString(file)
+                Bytes = file
             });
             withFile = $" with the file {fileName}";
         }
-        return Reply.Done($"{name} {record.RecordId} ({record.RecordGuid}) was created in {obj.DisplayName}{withFile}.");
+        return Reply.Done($"{name} {record.RecordId} ({record.RecordGuid}) was created in {obj.DisplayName}{withFile}{withStages}.");
     }
 
     static IResult Update(JsonObject body, string name, int objectType)

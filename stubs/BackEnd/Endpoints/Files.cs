@@ -1,6 +1,5 @@
 // The stand-in for the Back end Web API: the File area.
 using System.IO.Compression;
-using System.Text;
 using Microsoft.AspNetCore.Http.Features;
 
 namespace BackEnd;
@@ -73,7 +72,7 @@ public static class FilesEndpoints
                         return Fail(ctx, 404, $"Record {recordId} has no primary file" + (version > 0 ? $" of version {version}" : ""));
                     files.Add(primary);
                 }
-                return Zip(ctx, "PrimaryFiles", files.Select(f => (f.FileName, f.Content)));
+                return Zip(ctx, "PrimaryFiles", files.Select(f => (f.FileName, f.Bytes)));
             }
         });
 
@@ -91,7 +90,7 @@ public static class FilesEndpoints
                 var files = Latest(Store.Data.Files.Where(f => f.ObjectId == objectId && recordIds.Contains(f.RecordId) && template.Takes(f.FileName))).ToList();
                 if (files.Count == 0)
                     return Fail(ctx, 404, $"No files of the records match template {template.TemplateName}");
-                return Zip(ctx, template.TemplateName, files.Select(f => (f.FileName, f.Content)));
+                return Zip(ctx, template.TemplateName, files.Select(f => (f.FileName, f.Bytes)));
             }
         });
 
@@ -108,8 +107,8 @@ public static class FilesEndpoints
                     return Fail(ctx, 404, $"Record {recordId} of object {objectId} has no files");
                 var entries = all
                     ? ofRecord.GroupBy(f => (f.FileId, f.Revision)).Select(g => g.OrderByDescending(f => f.Version).First())
-                        .Select(f => (Path.GetFileNameWithoutExtension(f.FileName) + "-" + f.Revision + Path.GetExtension(f.FileName), f.Content))
-                    : Latest(ofRecord).Select(f => (f.FileName, f.Content));
+                        .Select(f => (Path.GetFileNameWithoutExtension(f.FileName) + "-" + f.Revision + Path.GetExtension(f.FileName), f.Bytes))
+                    : Latest(ofRecord).Select(f => (f.FileName, f.Bytes));
                 return Zip(ctx, $"RelatedFiles-{recordId}", entries.ToList());
             }
         });
@@ -126,7 +125,7 @@ public static class FilesEndpoints
                 var missing = fileIds.Where(id => !files.Any(f => f.FileId == id)).ToList();
                 if (missing.Count > 0)
                     return Fail(ctx, 404, $"File {string.Join(",", missing)} not found on record {recordId}");
-                return Zip(ctx, $"RelatedFiles-{recordId}", files.Select(f => (f.FileName, f.Content)));
+                return Zip(ctx, $"RelatedFiles-{recordId}", files.Select(f => (f.FileName, f.Bytes)));
             }
         });
     }
@@ -155,13 +154,13 @@ public static class FilesEndpoints
     }
 
     /// <summary>A zip of the entries, flat, as an attachment named name.zip.</summary>
-    static IResult Zip(HttpContext ctx, string name, IEnumerable<(string FileName, string Content)> entries)
+    static IResult Zip(HttpContext ctx, string name, IEnumerable<(string FileName, byte[] Content)> entries)
     {
         var buffer = new MemoryStream();
         using (var zip = new ZipArchive(buffer, ZipArchiveMode.Create, true))
             foreach (var (fileName, content) in entries)
                 using (var stream = zip.CreateEntry(fileName).Open())
-                    stream.Write(Encoding.UTF8.GetBytes(content ?? ""));
+                    stream.Write(content);
         ctx.Response.Headers.ContentDisposition = $"attachment; filename=\"{name}.zip\"";
         return Results.Bytes(buffer.ToArray(), "application/zip");
     }

@@ -1,5 +1,4 @@
 // The stand-in for the Back end Web API: the Objects area.
-using System.Text;
 using System.Text.Json;
 using System.Text.Json.Nodes;
 using System.Text.RegularExpressions;
@@ -323,7 +322,7 @@ public static class ObjectsEndpoints
                     return new
                     {
                         file_name = latest.FileName,
-                        file_size = Encoding.UTF8.GetByteCount(latest.Content ?? "").ToString(),
+                        file_size = latest.Bytes.Length.ToString(),
                         uploaded_date = versions[^1].UploadedDate,
                         modified_date = latest.UploadedDate,
                         revision = latest.Revision ?? "",
@@ -365,7 +364,7 @@ public static class ObjectsEndpoints
                     Version = same.Count > 0 ? same.Max(f => f.Version) + 1 : 1,
                     UserName = Input.User(ctx),
                     UploadedDate = DateTime.Now,
-                    Content = Encoding.UTF8.GetString(bytes),
+                    Bytes = bytes,
                     FileStructureId = (long?)body["file_structure_id"] ?? 0
                 });
                 return Reply.Done($"{name} was added to record {recordId}.");

@@ -38,6 +38,8 @@ public class ProjectTemplate
     public int ObjectId { get; set; }
     public long TemplateId { get; set; }
     public string TemplateName { get; set; }
+    /// <summary>The descriptions of the stages that a project made from the template gets.</summary>
+    public List<string> Stages { get; set; } = new();
 }
 
 /// <summary>Reads the numbers of a JSON body (the client writes whole numbers as integers).</summary>

@@ -41,7 +41,7 @@ public static class PropertyCardEndpoints
             long groupId = Input.QueryLong(ctx, "field_group_id") ?? Input.QueryLong(ctx, "fieldGroupId") ?? -1;
             string guid = Input.Query(ctx, "record_guid") ?? Input.Query(ctx, "recordGuid");
             lock (Store.Lock)
-                return Card(objectId, groupId, Store.Data.Records.FirstOrDefault(r => r.ObjectId == objectId && r.RecordGuid == guid));
+                return Card(objectId, groupId, Store.Data.Records.FirstOrDefault(r => r.ObjectId == objectId && string.Equals(r.RecordGuid, guid, StringComparison.OrdinalIgnoreCase)));
         });
 
         api.MapGet("PropertyCard/GroupsAndFieldsById", (HttpContext ctx) =>
@@ -101,7 +101,7 @@ public static class PropertyCardEndpoints
                 return Results.Json(new
                 {
                     file_name = last.FileName,
-                    file_size = $"{System.Text.Encoding.UTF8.GetByteCount(last.Content ?? "")} bytes",
+                    file_size = $"{last.Bytes.Length} bytes",
                     uploaded_date = versions[0].UploadedDate,
                     uploaded_by = versions[0].UserName,
                     last_modified = last.UploadedDate,
