@@ -7,7 +7,7 @@ Public Class CreateAndUpdateTests
     ''' Opens the screen, sets Object Id and its second input (GroupFieldId or Record Guid), presses
     ''' Get Fields, types the values (system name, value, ...) and presses Execute; returns the message.
     ''' </summary>
-    Private Shared Function Save(main As frmMain, operation As String, objectId As Integer, key As Object, ParamArray values As String()) As String
+    Friend Shared Function Save(main As frmMain, operation As String, objectId As Integer, key As Object, ParamArray values As String()) As String
         Dim panel = Open(main, operation)
         Dim grid = LoadFields(panel, objectId, key)
         For i = 0 To values.Length - 1 Step 2

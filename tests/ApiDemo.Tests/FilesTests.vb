@@ -87,15 +87,8 @@ Public Class FilesTests
                     image.SetPixel(0, 0, Drawing.Color.Red)
                     image.Save(png, Drawing.Imaging.ImageFormat.Png)
                 End Using
-                Dim create = Open(main, "Create Document")
-                Find(Of TextBox)(create, "textBox1").Text = png
-                Find(Of NumericUpDown)(create, "numObjectId").Value = 1
-                Find(Of NumericUpDown)(create, "numRecordId").Value = 101
-                Dim grid = Find(Of DataGridView)(create, "grdResult")
-                Click(create, "BtnGetFields")
-                Assert.True(WaitFor(Function() grid.Rows.Count > 0))
-                grid.Rows(0).Cells("Values").Value = "DOC-PNG"
-                Dim recordId = Text.RegularExpressions.Regex.Match(ClickForMessage(create, "btnExecute"), "^Document (\d+) ").Groups(1).Value
+                Find(Of TextBox)(Open(main, "Create Document"), "textBox1").Text = png
+                Dim recordId = Text.RegularExpressions.Regex.Match(CreateAndUpdateTests.Save(main, "Create Document", 1, 101, "part_number", "DOC-PNG"), "^Document (\d+) ").Groups(1).Value
 
                 Dim panel = Open(main, "Primary File")
                 Find(Of NumericUpDown)(panel, "numObjectId").Value = 1

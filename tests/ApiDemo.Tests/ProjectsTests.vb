@@ -115,12 +115,8 @@ Public Class ProjectsTests
         Run(Sub()
                 Dim main = Login()
                 Dim create = Open(main, "Create Project")
-                SetIds(create, "numObjectId", 3, "numRecordId", 301, "numTemplateId", 1)
-                Dim grid = Find(Of DataGridView)(create, "grdResult")
-                Click(create, "BtnGetFields")
-                Assert.True(WaitFor(Function() grid.Rows.Count > 0))
-                grid.Rows(0).Cells("Values").Value = "PRJ-T1"
-                Dim message = ClickForMessage(create, "btnExecute")
+                SetIds(create, "numTemplateId", 1)
+                Dim message = CreateAndUpdateTests.Save(main, "Create Project", 3, 301, "part_number", "PRJ-T1")
                 Assert.EndsWith(" with the stages of Standard project.", message)
                 Dim recordId = CInt(Text.RegularExpressions.Regex.Match(message, "^Project (\d+) ").Groups(1).Value)
 
