@@ -42,7 +42,7 @@ Public Class BomTests
         Run(Sub()
                 Dim panel = Open("Configurations")
                 SetNum(panel, "numObjectId", 2)
-                Find(Of TextBox)(panel, "txtRecordGuid").Text = "7c1d2e3f-4a5b-4c6d-8e9f-0a1b2c3d4e10"
+                Find(Of TextBox)(panel, "txtRecordGuid").Text = "7C1D2E3F-4A5B-4C6D-8E9F-0A1B2C3D4E10"
                 Dim names = JArray.Parse(Json(panel)).Select(Function(c) CStr(c("config_name")))
                 Assert.Equal({"Engineering BOM", "Production BOM"}, names)
             End Sub)
@@ -117,6 +117,10 @@ Public Class BomTests
                 ' Version 1 of the top level, one level deep.
                 Find(Of ComboBox)(panel, "cmbGetLatest").SelectedIndex = 1
                 SetNum(panel, "numVersionIndex", 1) : SetNum(panel, "numLevel", 1)
+                Assert.Equal({3L}, JArray.Parse(Json(panel)).Select(Function(r) CLng(r("config_instance_id"))))
+
+                ' The same record by its guid, given in upper case, which the record id gives way to.
+                SetNum(panel, "numRecordId", 1) : Find(Of TextBox)(panel, "txtRecordGuid").Text = "7C1D2E3F-4A5B-4C6D-8E9F-0A1B2C3D4E10"
                 Assert.Equal({3L}, JArray.Parse(Json(panel)).Select(Function(r) CLng(r("config_instance_id"))))
             End Sub)
     End Sub

@@ -88,7 +88,7 @@ public static class BomEndpoints
             string guid = Input.Query(ctx, "record_guid");
             lock (Store.Lock)
             {
-                var record = S.Records.FirstOrDefault(r => r.ObjectId == objectId && r.RecordGuid == guid);
+                var record = S.Records.FirstOrDefault(r => r.ObjectId == objectId && string.Equals(r.RecordGuid, guid, StringComparison.OrdinalIgnoreCase));
                 if (!string.IsNullOrEmpty(guid) && record == null) return Results.Json(Array.Empty<object>());
                 return Results.Json(S.BomConfigurations.Where(c => c.ObjectId == objectId).Select(c => new
                 {
@@ -144,7 +144,7 @@ public static class BomEndpoints
             string guid = Input.Query(ctx, "record_guid");
             lock (Store.Lock)
             {
-                var root = S.Records.FirstOrDefault(r => r.ObjectId == objectId && (string.IsNullOrEmpty(guid) ? r.RecordId == recordId : r.RecordGuid == guid));
+                var root = S.Records.FirstOrDefault(r => r.ObjectId == objectId && (string.IsNullOrEmpty(guid) ? r.RecordId == recordId : string.Equals(r.RecordGuid, guid, StringComparison.OrdinalIgnoreCase)));
                 var rows = new List<object>();
                 if (root == null) return Results.Json(rows);
                 int version = Input.QueryBool(ctx, "get_latest") ? Latest(root.ObjectId, root.RecordId) : (int)(Input.QueryLong(ctx, "version_index") ?? 0);
