@@ -329,6 +329,9 @@ public class Helpers
                                 string destinationPath = Path.GetFullPath(Path.Combine(path, entry.FullName));
                                 if (!IsInsideFolder(path, destinationPath))
                                     continue;
+                                Directory.CreateDirectory(Path.GetDirectoryName(destinationPath));
+                                if (string.IsNullOrEmpty(entry.Name))
+                                    continue;
                                 FileInfo zipFile = new FileInfo(destinationPath);
                                 if (zipFile.Exists)
                                     zipFile.Delete();
