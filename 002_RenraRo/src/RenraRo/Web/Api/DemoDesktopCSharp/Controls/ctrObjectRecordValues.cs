@@ -231,18 +231,20 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls
       base.Paint(graphics, clipBounds, cellBounds, rowIndex, cellState,
         null, null, errorText, cellStyle, advancedBorderStyle, paintParts);
 
-      var r = new RichTextBox();
-      if (value != null)
+      using (var r = new RichTextBox())
       {
-        // Only text that begins with the RTF header is parsed as rich text. Anything else is shown
-        // literally, so plain values with braces are not misread.
-        if (value.ToString().StartsWith(@"{\rtf"))
-          r.Rtf = value.ToString();
-        else r.Text = value.ToString();
-      }
+        if (value != null)
+        {
+          // Only text that begins with the RTF header is parsed as rich text. Anything else is shown
+          // literally, so plain values with braces are not misread.
+          if (value.ToString().StartsWith(@"{\rtf"))
+            r.Rtf = value.ToString();
+          else r.Text = value.ToString();
+        }
 
-      if (r.Text != string.Empty)
-        graphics.DrawString(r.Text, Control.DefaultFont, Brushes.Black, cellBounds.Left, cellBounds.Top);
+        if (r.Text != string.Empty)
+          graphics.DrawString(r.Text, Control.DefaultFont, Brushes.Black, cellBounds.Left, cellBounds.Top);
+      }
     }
   }
 }
