@@ -27,6 +27,7 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls
 
         private async void btnGetAll_Click(object sender, EventArgs e)
         {
+            bool populating = false;
             try
             {
                 Helpers.ShowLoading(true, this);
@@ -45,6 +46,8 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls
                     // A full fetch sends false so the tree is cleared and rebuilt from the
                     // top-level sections.
                     PopulateNodeOnDemand((int)numModuleId.Value, txtSectionId.Text, (int)numLevel.Value, false);
+                    // The load hides the loading indicator itself once its data has arrived.
+                    populating = true;
                 }
                 else
                 {
@@ -59,7 +62,8 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls
             }
             finally
             {
-                Helpers.ShowLoading(false, this);
+                if (!populating)
+                    Helpers.ShowLoading(false, this);
 
             }
         }
@@ -102,24 +106,35 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls
                 section_id = sectionId,
                 level = level
             };
-            var response = await Helpers.GetResponse<object>(parameters, "Objects/ObjectStructure?", "");
-
-            if (response.Body is not null)
+            try
             {
-                txtJSON.Text = JToken.Parse(response.Body).ToString(Formatting.Indented);
-                var myResponseObject = JsonConvert.DeserializeObject<List<ObjectTreeModelList>>(response.Body);
-                if (myResponseObject is not null)
+                var response = await Helpers.GetResponse<object>(parameters, "Objects/ObjectStructure?", "");
+
+                if (response.Body is not null)
                 {
-                    // On-demand loads keep the existing tree so that fetched children are merged
-                    // under nodes already shown.
-                    if (!onDemand)
-                        treeResult.Nodes.Clear();
-                    treeViewItems = myResponseObject;
-                    PopulateNode();
+                    txtJSON.Text = JToken.Parse(response.Body).ToString(Formatting.Indented);
+                    var myResponseObject = JsonConvert.DeserializeObject<List<ObjectTreeModelList>>(response.Body);
+                    if (myResponseObject is not null)
+                    {
+                        // On-demand loads keep the existing tree so that fetched children are merged
+                        // under nodes already shown.
+                        if (!onDemand)
+                            treeResult.Nodes.Clear();
+                        treeViewItems = myResponseObject;
+                        PopulateNode();
+                    }
                 }
+                else
+                    MessageBox.Show(Helpers.GetErrorMessage(response), modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Asterisk);
             }
-            else
-                MessageBox.Show(Helpers.GetErrorMessage(response), modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Asterisk);
+            catch (Exception ex)
+            {
+                MessageBox.Show(ex.Message, modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Exclamation);
+            }
+            finally
+            {
+                Helpers.ShowLoading(false, this);
+            }
         }
 
         private void PopulateNode()
