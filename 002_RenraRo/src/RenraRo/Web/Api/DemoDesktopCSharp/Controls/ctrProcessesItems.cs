@@ -69,6 +69,7 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls
 				// style says.
 				if (richTextBox.Text != string.Empty)
 					graphics.DrawString(richTextBox.Text, Control.DefaultFont, System.Drawing.Brushes.Black, cellBounds.Left, cellBounds.Top);
+				richTextBox.Dispose();
 			}
 		}
 
@@ -477,11 +478,17 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls
 								List<AffectedItemsDataModel> myResponseObjectTemp = new List<AffectedItemsDataModel>();
 								foreach (AffectedItemsDataModel item in myResponseObject)
 								{
+									var firstItem = item.affected_items.FirstOrDefault();
+									if (firstItem == null)
+									{
+										myResponseObjectTemp.Add(new AffectedItemsDataModel { affected_items = item.affected_items });
+										continue;
+									}
 									myResponseObjectTemp.Add(new AffectedItemsDataModel
 									{
-										object_id = item.affected_items.FirstOrDefault().object_id,
-										record_id = item.affected_items.FirstOrDefault().record_id,
-										record_guid = item.affected_items.FirstOrDefault().record_guid,
+										object_id = firstItem.object_id,
+										record_id = firstItem.record_id,
+										record_guid = firstItem.record_guid,
 										affected_items = item.affected_items
 									});
 								}
