@@ -74,11 +74,11 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls
         private void grvObjects_Click(object sender, EventArgs e)
         {
             grvProperties.Columns.Clear();
-            if (grvObjects.RowCount > 0)
+            if (grvObjects.SelectedRows.Count > 0)
             {
                  
                 // The grid has FullRowSelect and MultiSelect off, so at most one row is selected;
-                // a click with no selected row makes SelectedRows empty and this index throws.
+                // a click with no selected row leaves SelectedRows empty and is skipped above.
                 DataGridViewRow selectedRow = grvObjects.SelectedRows[0];
                 if (selectedRow != null)
                 {
