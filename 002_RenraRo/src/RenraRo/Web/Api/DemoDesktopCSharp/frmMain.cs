@@ -2053,6 +2053,50 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp
                     if (ctrFileInfo.Visible)
                         ctrFileInfo.Visible = false;
                 }
+                if (ctrRecordSave != null) ctrRecordSave.Visible = false;
+                if (ctrDocumentSave != null) ctrDocumentSave.Visible = false;
+                if (ctrProjectSave != null) ctrProjectSave.Visible = false;
+                if (ctrProcessSave != null) ctrProcessSave.Visible = false;
+                if (ctrCaseSave != null) ctrCaseSave.Visible = false;
+                if (ctrCRMSave != null) ctrCRMSave.Visible = false;
+                if (ctrRecordUpdate != null) ctrRecordUpdate.Visible = false;
+                if (ctrDocumentUpdate != null) ctrDocumentUpdate.Visible = false;
+                if (ctrProjectUpdate != null) ctrProjectUpdate.Visible = false;
+                if (ctrProcessUpdate != null) ctrProcessUpdate.Visible = false;
+                if (ctrCaseUpdate != null) ctrCaseUpdate.Visible = false;
+                if (ctrCRMUpdate != null) ctrCRMUpdate.Visible = false;
+                if (ctrProjects != null) ctrProjects.Visible = false;
+                if (ctrProcesses != null) ctrProcesses.Visible = false;
+                if (ctrProcessesItems != null) ctrProcessesItems.Visible = false;
+                if (ctrProjectsDeliverables != null) ctrProjectsDeliverables.Visible = false;
+                if (ctrAddRelatedFiles != null) ctrAddRelatedFiles.Visible = false;
+                if (ctrAddReferences != null) ctrAddReferences.Visible = false;
+                if (ctrCreateLinkedRecords != null) ctrCreateLinkedRecords.Visible = false;
+                if (ctrUpdateBomVariant != null) ctrUpdateBomVariant.Visible = false;
+                if (ctrBomChangeQuatity != null) ctrBomChangeQuatity.Visible = false;
+                if (ctrBomChangeMarkers != null) ctrBomChangeMarkers.Visible = false;
+                if (ctrBomAddTextLine != null) ctrBomAddTextLine.Visible = false;
+                if (ctrBomAddItems != null) ctrBomAddItems.Visible = false;
+                if (ctrBomRemoveItems != null) ctrBomRemoveItems.Visible = false;
+                if (ctrBomSave != null) ctrBomSave.Visible = false;
+                if (ctrProjectStages != null) ctrProjectStages.Visible = false;
+                if (ctrProjectTemplates != null) ctrProjectTemplates.Visible = false;
+                if (ctrPerformCheckOutBatch != null) ctrPerformCheckOutBatch.Visible = false;
+                if (ctrPerformCheckInBatch != null) ctrPerformCheckInBatch.Visible = false;
+                if (ctrPerformCheckIn != null) ctrPerformCheckIn.Visible = false;
+                if (ctrPerformCheckOut != null) ctrPerformCheckOut.Visible = false;
+                if (ctrFieldInfo != null) ctrFieldInfo.Visible = false;
+                if (ctrAddUser != null) ctrAddUser.Visible = false;
+                if (ctrUpdateUser != null) ctrUpdateUser.Visible = false;
+                if (ctrGetUserAndGroups != null) ctrGetUserAndGroups.Visible = false;
+                if (ctrAddUserToGroup != null) ctrAddUserToGroup.Visible = false;
+                if (ctrAddGroup != null) ctrAddGroup.Visible = false;
+                if (ctrDeleteGroup != null) ctrDeleteGroup.Visible = false;
+                if (ctrDeleteUsers != null) ctrDeleteUsers.Visible = false;
+                if (ctrEnalbleDisableUsers != null) ctrEnalbleDisableUsers.Visible = false;
+                if (ctrRemoveUsersFromGroup != null) ctrRemoveUsersFromGroup.Visible = false;
+                if (ctrResetUserPassword != null) ctrResetUserPassword.Visible = false;
+                if (ctrGetUsersInGroup != null) ctrGetUsersInGroup.Visible = false;
             }
             catch(Exception)
             {
