@@ -215,6 +215,10 @@ Public Class Helpers
                      If Not entryOutputPath.StartsWith(basePath, StringComparison.OrdinalIgnoreCase) Then
                         Continue For
                      End If
+                     System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(entryOutputPath))
+                     If String.IsNullOrEmpty(zipEntry.Name) Then
+                        Continue For
+                     End If
                      Dim fi As New FileInfo(entryOutputPath)
 
                      ' ExtractToFile without overwrite throws if the file exists.
