@@ -131,6 +131,7 @@ Public Class ctrObjectRecordValues
                 graphics.DrawString(r.Text, Control.DefaultFont, Brushes.Black, cellBounds.Left, cellBounds.Top)
             End If
 
+            r.Dispose()
         End Sub
 
     End Class

@@ -125,6 +125,7 @@ Public Class ctrObjectRecords
             If rtb.Text <> String.Empty Then
                 graphics.DrawString(rtb.Text, DefaultFont, Brushes.Black, cellBounds.Left(), cellBounds.Top())
             End If
+            rtb.Dispose()
         End Sub
     End Class
 

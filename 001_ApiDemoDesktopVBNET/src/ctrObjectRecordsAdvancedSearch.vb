@@ -174,6 +174,7 @@ Public Class ctrObjectRecordsAdvancedSearch
                 graphics.DrawString(richTextBox.Text, textFont, Brushes.Black, cellBounds.Left, cellBounds.Top)
             End If
 
+            richTextBox.Dispose()
         End Sub
     End Class
 

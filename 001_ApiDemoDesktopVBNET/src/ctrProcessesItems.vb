@@ -182,6 +182,7 @@ Public Class ctrProcessesItems
                            cellBounds.Top)
 
             End If
+            objRichTextBox.Dispose()
         End Sub
 
     End Class
