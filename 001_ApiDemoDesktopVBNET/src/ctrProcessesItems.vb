@@ -228,11 +228,13 @@ Public Class ctrProcessesItems
 
                             objProcessItemsToAdd = New AffectedItemsDataModel()
                             ' Every id is taken from the first affected item. An entry with an
-                            ' empty affected_items list throws here, and the Catch then clears
-                            ' both grids.
-                            objProcessItemsToAdd.object_id = objProcessItem.affected_items.FirstOrDefault().object_id
-                            objProcessItemsToAdd.record_id = objProcessItem.affected_items.FirstOrDefault().record_id
-                            objProcessItemsToAdd.record_guid = objProcessItem.affected_items.FirstOrDefault().record_guid
+                            ' empty affected_items list keeps its ids unset.
+                            Dim firstItem = objProcessItem.affected_items.FirstOrDefault()
+                            If firstItem IsNot Nothing Then
+                                objProcessItemsToAdd.object_id = firstItem.object_id
+                                objProcessItemsToAdd.record_id = firstItem.record_id
+                                objProcessItemsToAdd.record_guid = firstItem.record_guid
+                            End If
                             objProcessItemsToAdd.affected_items = objProcessItem.affected_items
                             lstProcessItems.Add(objProcessItemsToAdd)
 
