@@ -101,6 +101,7 @@ Public Class ctrObjectStructure
 
 #Region "GET"
     Private Async Sub btnGetAll_Click(sender As Object, e As EventArgs) Handles btnGetAll.Click
+        Dim populating = False
         Try
             Helpers.ShowLoading(True, Me)
             If Not String.IsNullOrEmpty(Helpers.UToken) Then
@@ -111,6 +112,8 @@ Public Class ctrObjectStructure
                     numLevel.Enabled = False
                 End If
                 PopulateNodeOnDemand(numModuleId.Value, txtSectionId.Text, numLevel.Value, False)
+                ' The load hides the loading indicator itself once its data has arrived.
+                populating = True
             Else
                 MsgBox("You must provide a valid Token!", MsgBoxStyle.Information, g_ApplicationTile)
             End If
@@ -119,30 +122,36 @@ Public Class ctrObjectStructure
                 MsgBox(ex.InnerException.ToString(), MsgBoxStyle.Exclamation, g_ApplicationTile)
             End If
         Finally
-            Helpers.ShowLoading(False, Me)
+            If Not populating Then Helpers.ShowLoading(False, Me)
         End Try
     End Sub
     Private Async Sub PopulateNodeOnDemand(ByVal moduleId As Integer, ByVal sectionId As String, ByVal level As Integer, onDemand As Boolean)
         Dim parameters = New With {.module_id = moduleId, .section_id = sectionId, .level = level}
         Dim response As AsyncMethods.WebRequest.Response
 
-        response = Await Helpers.GetResponse(Of Object)(parameters, "Objects/ObjectStructure?", "", False)
+        Try
+            response = Await Helpers.GetResponse(Of Object)(parameters, "Objects/ObjectStructure?", "", False)
 
-        If response.Body IsNot Nothing Then
-            txtJSON.Text = JToken.Parse(response.Body).ToString(Formatting.Indented)
-            Dim items = JsonConvert.DeserializeObject(Of List(Of ObjectTreeModelList))(response.Body)
-            If items IsNot Nothing Then
-                ' An on-demand load keeps the existing tree and merges into it; a full load starts
-                ' empty.
-                If Not onDemand Then
-                    treeResult.Nodes.Clear()
+            If response.Body IsNot Nothing Then
+                txtJSON.Text = JToken.Parse(response.Body).ToString(Formatting.Indented)
+                Dim items = JsonConvert.DeserializeObject(Of List(Of ObjectTreeModelList))(response.Body)
+                If items IsNot Nothing Then
+                    ' An on-demand load keeps the existing tree and merges into it; a full load starts
+                    ' empty.
+                    If Not onDemand Then
+                        treeResult.Nodes.Clear()
+                    End If
+                    treeViewItems = items
+                    PopulateNode()
                 End If
-                treeViewItems = items
-                PopulateNode()
+            Else
+                MsgBox(Helpers.GetErrorMessage(response), MsgBoxStyle.Information, g_ApplicationTile)
             End If
-        Else
-            MsgBox(Helpers.GetErrorMessage(response), MsgBoxStyle.Information, g_ApplicationTile)
-        End If
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, g_ApplicationTile)
+        Finally
+            Helpers.ShowLoading(False, Me)
+        End Try
     End Sub
     Private Async Function CheckForDocuments(ByVal moduleId As Integer) As Task(Of Boolean)
         ' Clearing the section id here means Get All always requests the module's top level,
