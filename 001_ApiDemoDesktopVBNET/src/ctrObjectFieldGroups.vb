@@ -13,7 +13,7 @@ Public Class ctrObjectFieldGroups
         ' Old columns are dropped so a new object's columns don't mix with the last one's.
         grvProperties.Columns.Clear
 
-        If Me.grvObjects.RowCount > 0 Then
+        If Me.grvObjects.SelectedRows.Count > 0 Then
             ' MultiSelect is off and FullRowSelect is on, so index 0 is the only selected row.
             Dim l_row = Me.grvObjects.SelectedRows(0)
             If NOt l_row Is Nothing Then

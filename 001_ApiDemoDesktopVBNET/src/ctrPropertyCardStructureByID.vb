@@ -5,7 +5,7 @@ Public Class ctrPropertyCardStructureByID
     Private Sub grvObjects_Click(sender As Object, e As EventArgs) Handles grvObjects.Click
         If Not grvProperties.DataSource Is Nothing Then Call grvProperties.DataSource.Clear()
         grvProperties.Columns.Clear()
-        If grvObjects.RowCount > 0 Then
+        If grvObjects.SelectedRows.Count > 0 Then
             Dim _Row As DataGridViewRow
             ' MultiSelect is off and selection is full-row, so index 0 is the only selected row.
             _Row = grvObjects.SelectedRows(0)

@@ -10,7 +10,7 @@ Public Class ctrPropertyCardStructureSettings
             grvProperties.DataSource.Clear()
         End If
         grvProperties.Columns.Clear()
-        If grvObjects.RowCount > 0 Then
+        If grvObjects.SelectedRows.Count > 0 Then
             Dim row As DataGridViewRow = grvObjects.SelectedRows(0)
             If row IsNot Nothing Then
                 ' Column position 18 is fixed here; if the table's columns change order, this

@@ -79,7 +79,7 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls
             // the new table is bound.
             grvProperties.Columns.Clear();
 
-            if (grvObjects.RowCount > 0)
+            if (grvObjects.SelectedRows.Count > 0)
             {
                 var r = grvObjects.SelectedRows[0];
 
