@@ -1478,6 +1478,50 @@ Public Class frmMain
             If Me.ctrObjectRecordValues IsNot Nothing Then If Me.ctrObjectRecordValues.Visible Then Me.ctrObjectRecordValues.Visible = False
 
             If Me.ctrFileInfo IsNot Nothing Then If Me.ctrFileInfo.Visible Then Me.ctrFileInfo.Visible = False
+            If ctrRecordSave IsNot Nothing Then ctrRecordSave.Visible = False
+            If ctrDocumentSave IsNot Nothing Then ctrDocumentSave.Visible = False
+            If ctrProjectSave IsNot Nothing Then ctrProjectSave.Visible = False
+            If ctrProcessSave IsNot Nothing Then ctrProcessSave.Visible = False
+            If ctrCaseSave IsNot Nothing Then ctrCaseSave.Visible = False
+            If ctrCRMSave IsNot Nothing Then ctrCRMSave.Visible = False
+            If ctrRecordUpdate IsNot Nothing Then ctrRecordUpdate.Visible = False
+            If ctrDocumentUpdate IsNot Nothing Then ctrDocumentUpdate.Visible = False
+            If ctrProjectUpdate IsNot Nothing Then ctrProjectUpdate.Visible = False
+            If ctrProcessUpdate IsNot Nothing Then ctrProcessUpdate.Visible = False
+            If ctrCaseUpdate IsNot Nothing Then ctrCaseUpdate.Visible = False
+            If ctrCRMUpdate IsNot Nothing Then ctrCRMUpdate.Visible = False
+            If ctrProjects IsNot Nothing Then ctrProjects.Visible = False
+            If ctrProcesses IsNot Nothing Then ctrProcesses.Visible = False
+            If ctrProcessesItems IsNot Nothing Then ctrProcessesItems.Visible = False
+            If ctrProjectsDeliverables IsNot Nothing Then ctrProjectsDeliverables.Visible = False
+            If ctrAddRelatedFiles IsNot Nothing Then ctrAddRelatedFiles.Visible = False
+            If ctrAddReferences IsNot Nothing Then ctrAddReferences.Visible = False
+            If ctrCreateLinkedRecords IsNot Nothing Then ctrCreateLinkedRecords.Visible = False
+            If ctrUpdateBomVariant IsNot Nothing Then ctrUpdateBomVariant.Visible = False
+            If ctrBomChangeQuatity IsNot Nothing Then ctrBomChangeQuatity.Visible = False
+            If ctrBomChangeMarkers IsNot Nothing Then ctrBomChangeMarkers.Visible = False
+            If ctrBomAddTextLine IsNot Nothing Then ctrBomAddTextLine.Visible = False
+            If ctrBomAddItems IsNot Nothing Then ctrBomAddItems.Visible = False
+            If ctrBomRemoveItems IsNot Nothing Then ctrBomRemoveItems.Visible = False
+            If ctrBomSave IsNot Nothing Then ctrBomSave.Visible = False
+            If ctrProjectStages IsNot Nothing Then ctrProjectStages.Visible = False
+            If ctrPerformCheckOutBatch IsNot Nothing Then ctrPerformCheckOutBatch.Visible = False
+            If ctrPerformCheckInBatch IsNot Nothing Then ctrPerformCheckInBatch.Visible = False
+            If ctrPerformCheckIn IsNot Nothing Then ctrPerformCheckIn.Visible = False
+            If ctrPerformCheckOut IsNot Nothing Then ctrPerformCheckOut.Visible = False
+            If ctrProjectTemplate IsNot Nothing Then ctrProjectTemplate.Visible = False
+            If ctrFieldInfo IsNot Nothing Then ctrFieldInfo.Visible = False
+            If ctrAddUser IsNot Nothing Then ctrAddUser.Visible = False
+            If ctrUpdateUser IsNot Nothing Then ctrUpdateUser.Visible = False
+            If ctrGetUserAndGroups IsNot Nothing Then ctrGetUserAndGroups.Visible = False
+            If ctrAddUserToGroup IsNot Nothing Then ctrAddUserToGroup.Visible = False
+            If ctrAddGroup IsNot Nothing Then ctrAddGroup.Visible = False
+            If ctrDeleteGroup IsNot Nothing Then ctrDeleteGroup.Visible = False
+            If ctrDeleteUsers IsNot Nothing Then ctrDeleteUsers.Visible = False
+            If ctrEnalbleDisableUsers IsNot Nothing Then ctrEnalbleDisableUsers.Visible = False
+            If ctrRemoveUsersFromGroup IsNot Nothing Then ctrRemoveUsersFromGroup.Visible = False
+            If ctrResetUserPassword IsNot Nothing Then ctrResetUserPassword.Visible = False
+            If ctrGetUsersInGroup IsNot Nothing Then ctrGetUsersInGroup.Visible = False
 
         Catch ex As Exception
 
