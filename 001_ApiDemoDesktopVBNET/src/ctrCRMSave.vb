@@ -192,10 +192,12 @@ Public Class ctrCRMSave
 
                     End If
                 Else
-                    MessageBox.Show("You must provide a valid Token!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+                    MessageBox.Show("An error occurred. Please Try Again!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                     Exit Sub
                 End If
 
+            Else
+                MessageBox.Show("You must provide a valid Token!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             End If
         Catch ex As Exception
 

@@ -151,8 +151,10 @@ Public Class ctrCaseUpdate
                         End If
                     End If
                 Else
-                    MessageBox.Show("You must provide a valid Token!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show("An error occurred. Please Try Again!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
+            Else
+                MessageBox.Show("You must provide a valid Token!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Catch ex As Exception
         End Try

@@ -78,6 +78,7 @@ Public Class ctrDocumentSave
         Try
             Dim key As String = Helpers.UToken
             If String.IsNullOrEmpty(key) Then
+                MessageBox.Show("You must provide a valid Token!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             End If
 
@@ -139,7 +140,7 @@ Public Class ctrDocumentSave
                     Next
                 End If
             Else
-                MessageBox.Show("You must provide a valid Token!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("An error occurred. Please Try Again!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Catch ex As Exception
         End Try

@@ -232,9 +232,11 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls.PropertyCard
                     }
                     else
                     {
-                        MessageBox.Show(g_strYouMustProvideAValidToken, g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information);
+                        MessageBox.Show(g_strAnErrorOccurredPleaseTryAgain, g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information);
                     }
                 }
+                else
+                    MessageBox.Show(g_strYouMustProvideAValidToken, g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information);
             }
             catch (Exception)
             {
