@@ -55,6 +55,11 @@ Public Class LoginTests
                 Assert.Equal(10, tree.Nodes.Count)
                 Assert.False(Application.OpenForms.OfType(Of frmLogin)().First().Visible)
                 Assert.False(String.IsNullOrEmpty(Helpers.UToken))
+
+                ' Choosing an area hides the operation's panel, a Create panel too.
+                Dim panel = Open(main, "Create Record")
+                tree.SelectedNode = tree.Nodes(0)
+                Assert.False(panel.Visible)
             End Sub)
     End Sub
 

@@ -86,6 +86,14 @@ Public Class ObjectsTests
                 ' A documents module comes a level at a time: Released drawings shows a placeholder until expanded.
                 Execute(panel, "numModuleId", 1)
                 Assert.Contains("Documents/Drawings/Released drawings/", Paths(panel))
+
+                ' A load that fails on expand is told in a message; Get All then starts again.
+                g_address = "http://localhost:1/api/"
+                Dim seen = Messages.Count
+                Find(Of TreeView)(panel, "treeResult").Nodes.Find("1003", True).First().Expand()
+                Assert.True(WaitFor(Function() Messages.Count > seen), "No message was shown.")
+                g_address = BackEndUrl
+                Execute(panel, "numModuleId", 1)
                 Dim released = Find(Of TreeView)(panel, "treeResult").Nodes.Find("1003", True).First()
                 released.Expand()
                 Assert.True(WaitFor(Function() Paths(panel).Contains("Documents/Drawings/Released drawings/Old releases")))

@@ -32,9 +32,15 @@ Public Class PropertyCardTests
                 Execute(panel, "numObjectId", 1, "numRecordId", 1, "numFieldGroupId", 101, "numTabId", 11)
                 Assert.Equal({"General"}, Column(panel, "grvObjects", "group_name"))
                 Dim groups = Find(Of DataGridView)(panel, "grvObjects")
+                Dim clickGroups = Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(groups, {EventArgs.Empty})
                 groups.Rows(0).Selected = True
-                GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(groups, {EventArgs.Empty})
+                clickGroups()
                 Assert.Equal({"DOC-0001", "Assembly drawing"}, Column(panel, "grvProperties", "saved_value"))
+
+                ' A click with no row selected shows no fields.
+                groups.ClearSelection()
+                clickGroups()
+                Assert.Empty(Find(Of DataGridView)(panel, "grvProperties").Columns)
 
                 ' The group is not on the Files tab.
                 Assert.Equal("[]", Execute(panel, "numTabId", 12))
