@@ -42,7 +42,7 @@ Public Class ctrObjectById
             If Not String.IsNullOrEmpty(strToken) Then
 
                 ' The control limits the id to 1 through 1000000.
-                Dim objParameter As New p(Of Decimal)(numObjectId.Value)
+                Dim objParameter As New ObjectIdParameter(Of Decimal)(numObjectId.Value)
 
                 Dim objResponse As AsyncMethods.WebRequest.Response = Await Helpers.GetResponse(Of Object)(objParameter, "Objects/ObjectById?", "", False)
 

@@ -81,7 +81,7 @@ Public Class ctrObjectTree
             Dim Token = Helpers.UToken
             If Not String.IsNullOrEmpty(Token) Then
 
-                Dim param1 As New p(Of Decimal)(numObjectId.Value)
+                Dim param1 As New ObjectIdParameter(Of Decimal)(numObjectId.Value)
 
                 Dim iXRCResponse As AsyncMethods.WebRequest.Response = Await Helpers.GetResponse(Of Object)(param1, "Objects/ObjectTree?", "", False)
 

@@ -39,7 +39,7 @@ Public Class ctrReferenceFolder
 
                 ' The designer limits numObjectId to 1 through 1,000,000, so the parameter always
                 ' falls in that range.
-                Dim objParams As New p(Of Decimal)(numObjectId.Value), oResponse As AsyncMethods.WebRequest.Response
+                Dim objParams As New ObjectIdParameter(Of Decimal)(numObjectId.Value), oResponse As AsyncMethods.WebRequest.Response
 
                 oResponse = Await Helpers.GetResponse(Of Object)(objParams, "Objects/ReferenceFolder?", "", False)
 

@@ -39,7 +39,7 @@ Public Class ctrSections
             Dim strToken As String = Helpers.UToken
 
             If Not String.IsNullOrEmpty(strToken) Then
-                Dim iObjectId As p(Of Decimal) = New p(Of Decimal)(numObjectId.Value)
+                Dim iObjectId As ObjectIdParameter(Of Decimal) = New ObjectIdParameter(Of Decimal)(numObjectId.Value)
 
                 Dim result = Await Helpers.GetResponse(Of Object)(iObjectId, "PropertyCard/Sections?", "Get", False)
                 If (result.Body IsNot Nothing) Then

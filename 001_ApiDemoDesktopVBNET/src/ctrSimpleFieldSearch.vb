@@ -40,7 +40,7 @@ Public Class ctrSimpleFieldSearch
             If Not String.IsNullOrEmpty(strToken) Then
 
                 ' The spinner keeps the id between 1 and 1000000.
-                Dim body As New p(Of Decimal)(numObjectId.Value)
+                Dim body As New ObjectIdParameter(Of Decimal)(numObjectId.Value)
 
                 Dim _resp As AsyncMethods.WebRequest.Response
                 Dim objResponse As Task(Of AsyncMethods.WebRequest.Response) = Helpers.GetResponse(Of Object)(body, "Objects/SimpleSearchFields?", "", False)

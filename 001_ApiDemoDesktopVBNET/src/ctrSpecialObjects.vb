@@ -30,7 +30,7 @@ Public Class ctrSpecialObjects
             If Not String.IsNullOrEmpty(token) Then
 
                 ' The numeric control keeps the id between 1 and 1,000,000.
-                Dim objectId As New p(Of Decimal)(numObjectId.Value)
+                Dim objectId As New ObjectIdParameter(Of Decimal)(numObjectId.Value)
 
                 'each of these correspond to the .action/.method in our controller 
                 Dim response As AsyncMethods.WebRequest.Response =

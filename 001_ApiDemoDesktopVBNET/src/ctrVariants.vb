@@ -16,7 +16,7 @@ Public Class ctrVariants
             If Not String.IsNullOrEmpty(Token) Then
 
                 ' Prepare the parameters for the request
-                Dim Parameter As New p(Of Decimal)(numObjectId.Value)
+                Dim Parameter As New ObjectIdParameter(Of Decimal)(numObjectId.Value)
 
                 ' Execute the request & Get the response
                 Dim Response As AsyncMethods.WebRequest.Response = Await Helpers.GetResponse(Of Object)(Parameter, "BOM/Variants?", "Get", False)

@@ -10,7 +10,7 @@ Public Class ctrViews
             Dim body As AsyncMethods.WebRequest.Response
             Dim Token As String = Helpers.UToken
             If Not String.IsNullOrEmpty(Token) Then
-                Dim request As New r(Of Decimal)(numConfigId.Value)
+                Dim request As New ConfigIdParameter(Of Decimal)(numConfigId.Value)
                 body = Await Helpers.GetResponse(Of Object)(request, "BOM/Views?", "Get", False)
                 ' And evaluates both sides, but Visual Basic compares a Nothing string as equal to
                 ' "", so this never throws.

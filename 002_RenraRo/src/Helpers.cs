@@ -385,7 +385,7 @@ public class Helpers
     {
         try
         {
-            n<long> parameters = new n<long>(objetId);
+            FilePathParameter<long> parameters = new FilePathParameter<long>(objetId);
 
             var response = await GetResponse<object>(parameters, "File/FilePath?", "Get");
 

@@ -3,9 +3,9 @@ namespace RenraRo.Support.Web.Api.Receiver
     /// <summary>
     /// The object id for File/FilePath, sent under the name that ctrFilePath uses for it.
     /// </summary>
-    public class n<T>
+    public class FilePathParameter<T>
     {
-        public n(T value)
+        public FilePathParameter(T value)
         {
             ObjectId = value;
         }

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The BOM config id of a query, under the name the other BOM calls use.
 ''' </summary>
-Public Class r(Of T)
+Public Class ConfigIdParameter(Of T)
     Public Property config_id As T
 
     Public Sub New(value As T)

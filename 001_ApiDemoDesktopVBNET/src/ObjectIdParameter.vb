@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The object id of a query, under the name the other object calls use.
 ''' </summary>
-Public Class p(Of T)
+Public Class ObjectIdParameter(Of T)
     Public Property object_id As T
 
     Public Sub New(value As T)
