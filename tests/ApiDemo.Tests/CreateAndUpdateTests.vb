@@ -1,6 +1,6 @@
 Imports System.Text.RegularExpressions
 
-''' <summary>Create and Update (jobs #58-69): the property card screens against stubs/BackEnd.</summary>
+''' <summary>Create and Update: the property card screens against stubs/BackEnd.</summary>
 Public Class CreateAndUpdateTests
 
     ''' <summary>
