@@ -213,7 +213,7 @@ Public Class ctrBomSave
                         If resMessage IsNot Nothing Then
                             ' The icon follows the server's Success flag: Information on success,
                             ' Error otherwise.
-                            MessageBox.Show(resMessage.Message, g_ApplicationTile, MessageBoxButtons.OK, CType(If(resMessage.Success, MessageBoxIcon.Information, MessageBoxIcon.Error), MessageBoxIcon))
+                            MessageBox.Show(resMessage.Message, g_ApplicationTile, MessageBoxButtons.OK, If(resMessage.Success, MessageBoxIcon.Information, MessageBoxIcon.Error))
                         End If
                     Else
                         MessageBox.Show("An error occurred. Please Try Again!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -50,9 +50,8 @@ Partial Public Class ctrCreateLinkedRecords
                         objResponseObject = JsonConvert.DeserializeObject(Of ResponseMessageModel)(RequestResult)
 
                         If objResponseObject IsNot Nothing Then
-                            ' Icon 64 is Information and 16 is Error, so the reply's Success flag
-                            ' picks the icon.
-                            MessageBox.Show(objResponseObject.Message, g_ApplicationTile, MessageBoxButtons.OK, CType(If(objResponseObject.Success, 64, 16), MessageBoxIcon))
+                            ' The reply's Success flag picks the icon.
+                            MessageBox.Show(objResponseObject.Message, g_ApplicationTile, MessageBoxButtons.OK, If(objResponseObject.Success, MessageBoxIcon.Information, MessageBoxIcon.Error))
                         End If
                     Else
                         MessageBox.Show("An error occurred. Please Try Again!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -452,14 +452,14 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls
 					{
 						// The property names of this anonymous object become the request parameter
 						// names, so they must match what the service expects.
-						var withBlock = new
+						var parameters = new
 						{
 							object_id = numObjectId.Value,
 							record_id = numRecordId.Value,
 							show_all = showAll
 						};
 
-						AsyncMethods.WebRequest.Response response = await Helpers.GetResponse<object>(withBlock, "Processes/GetAffectedItemsInProcess?", "", false);
+						AsyncMethods.WebRequest.Response response = await Helpers.GetResponse<object>(parameters, "Processes/GetAffectedItemsInProcess?", "", false);
 
 						// Check if got results
 						if (response.Body != null)
@@ -535,10 +535,10 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls
 
 		private void ctrObjectRecords_Load(object sender, System.EventArgs e)
 		{
-			var argvdValueList = cmbShowAll.Items;
-			argvdValueList.Clear();
-			argvdValueList.Add("True");
-			argvdValueList.Add("False");
+			var showAllItems = cmbShowAll.Items;
+			showAllItems.Clear();
+			showAllItems.Add("True");
+			showAllItems.Add("False");
 			// Index 0 makes "True" the default choice.
 			cmbShowAll.SelectedIndex = 0;
 
