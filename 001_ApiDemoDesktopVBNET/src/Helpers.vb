@@ -181,7 +181,7 @@ Public Class Helpers
          End If
 
          ' For example, "application/zip" gives "zip", so the file is saved as name.zip.
-         Dim fileExtension As String = response.Result.ContentType.Split("/"c).Last()
+         Dim fileExtension As String = response.Result.ContentType.Split(";"c)(0).Trim().Split("/"c).Last()
          Dim file As New FileInfo(System.IO.Path.Combine(path, String.Format("{0}.{1}", fileName, fileExtension)))
 
          ' OpenWrite does not truncate, so an older, longer file would otherwise keep trailing
