@@ -32,6 +32,8 @@ Public Class ctrConfigurations
         Catch ex As Exception
             If ex.InnerException IsNot Nothing Then
                 MsgBox(ex.InnerException.ToString(), MsgBoxStyle.Exclamation, g_ApplicationTile)
+            Else
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, g_ApplicationTile)
             End If
         End Try
     End Sub
