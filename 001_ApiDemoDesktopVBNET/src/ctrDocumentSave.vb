@@ -143,6 +143,7 @@ Public Class ctrDocumentSave
                 MessageBox.Show("An error occurred. Please Try Again!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
 
     End Sub
