@@ -66,9 +66,12 @@ Public Class ctrExportFilesWithTemplate
                     Exit Sub
                 End If
             Catch ex As Exception
-                ' Only exceptions that carry an inner exception are shown.
+                txtJSON.Text = ""
+                ' An inner exception is shown when present; otherwise the exception's own message.
                 If ex.InnerException IsNot Nothing Then
                     MsgBox(ex.InnerException.ToString(), MsgBoxStyle.Exclamation, g_ApplicationTile)
+                Else
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation, g_ApplicationTile)
                 End If
             End Try
 
