@@ -56,8 +56,11 @@ Public Class ctrExportRelatedFilesAll
         End If
 
       Catch ex As Exception
+        txtJSON.Text = ""
         If ex.InnerException IsNot Nothing Then
           MsgBox(ex.InnerException.ToString, MsgBoxStyle.Exclamation, g_ApplicationTile)
+        Else
+          MsgBox(ex.Message, MsgBoxStyle.Exclamation, g_ApplicationTile)
         End If
       End Try
       btnExecute.Enabled = True
