@@ -63,8 +63,11 @@ Public Class ctrExportRelatedFilesSpecific
                     MsgBox("You must provide a valid Token!", MsgBoxStyle.Information, g_ApplicationTile)
                 End If
             Catch ex As Exception
+                txtJSON.Text = ""
                 If ex.InnerException IsNot Nothing Then
                     MsgBox(ex.InnerException.ToString, MsgBoxStyle.Exclamation, g_ApplicationTile)
+                Else
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation, g_ApplicationTile)
                 End If
             End Try
             ' Placed after the Try block so the button is re-enabled even when a call throws.
