@@ -72,6 +72,8 @@ Public Class ctrExportTemplates
         Catch ex As Exception
             If ex.InnerException IsNot Nothing Then
                 MsgBox(ex.InnerException.ToString, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, g_ApplicationTile)
+            Else
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, g_ApplicationTile)
             End If
         End Try
     End Sub
