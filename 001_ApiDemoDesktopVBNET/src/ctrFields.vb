@@ -32,9 +32,9 @@ Public Class ctrFields
             If Response.Body IsNot Nothing And Response.Body <> "" Then txtJSON.Text = JToken.Parse(Response.Body).ToString(Newtonsoft.Json.Formatting.Indented) Else MsgBox(Helpers.GetErrorMessage(Response), vbInformation + vbOKOnly, g_ApplicationTile)
 
         Catch ex As Exception
-            ' Only exceptions with an inner exception are reported; any other failure leaves the
-            ' output blank.
-            If ex.InnerException IsNot Nothing Then MsgBox(ex.InnerException.ToString(), vbExclamation + vbOKOnly, g_ApplicationTile)
+            ' Exceptions with an inner exception report that inner exception; any other failure
+            ' reports its own message.
+            If ex.InnerException IsNot Nothing Then MsgBox(ex.InnerException.ToString(), vbExclamation + vbOKOnly, g_ApplicationTile) Else MsgBox(ex.Message, vbExclamation + vbOKOnly, g_ApplicationTile)
         End Try
 
     End Sub
