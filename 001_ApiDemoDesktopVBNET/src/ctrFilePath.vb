@@ -34,10 +34,12 @@ Public Class ctrFilePath
             End If
 
         Catch ex As Exception
-            ' Only exceptions that carry an inner exception are reported; any other failure ends
-            ' silently.
+            ' Exceptions that carry an inner exception report it; any other failure reports its
+            ' own message.
             If ex.InnerException IsNot Nothing Then
                 MsgBox(ex.InnerException.ToString, MsgBoxStyle.Exclamation, g_ApplicationTile)
+            Else
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, g_ApplicationTile)
             End If
         End Try
 
