@@ -70,7 +70,7 @@ Public Class ctrModules
 
         Catch ex As Exception
 
-            If ex.InnerException IsNot Nothing Then MsgBox(ex.InnerException.ToString, vbExclamation + vbOKOnly, g_ApplicationTile)
+            If ex.InnerException IsNot Nothing Then MsgBox(ex.InnerException.ToString, vbExclamation + vbOKOnly, g_ApplicationTile) Else MsgBox(ex.Message, vbExclamation + vbOKOnly, g_ApplicationTile)
 
         End Try
 
