@@ -81,6 +81,8 @@ Public Class ctrObjectById
         Catch ex As Exception
             If Not ex.InnerException Is Nothing Then
                 MsgBox(ex.InnerException.ToString, MsgBoxStyle.Exclamation, g_ApplicationTile)
+            Else
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, g_ApplicationTile)
             End If
         End Try
 
