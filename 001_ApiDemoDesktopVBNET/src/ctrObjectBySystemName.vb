@@ -83,9 +83,11 @@ Public Class ctrObjectBySystemName
             End If
 
         Catch ex As Exception
-            ' Only the inner exception is shown; an exception without one shows no message.
+            ' The inner exception is shown when present; otherwise the exception itself is shown.
             If ex.InnerException IsNot Nothing Then
                 MsgBox(ex.InnerException.ToString, MsgBoxStyle.Exclamation, g_ApplicationTile)
+            Else
+                MsgBox(ex.ToString, MsgBoxStyle.Exclamation, g_ApplicationTile)
             End If
         End Try
     End Sub
