@@ -77,6 +77,8 @@ Public Class ctrObjectFieldGroups
         Catch ex As Exception
             If Not ex.InnerException Is Nothing Then
                 MsgBox(ex.InnerException.ToString, MsgBoxStyle.Exclamation, g_ApplicationTile)
+            Else
+                MsgBox(ex.ToString, MsgBoxStyle.Exclamation, g_ApplicationTile)
             End If
 
         End Try
