@@ -64,8 +64,8 @@ Public Class ctrObjectFieldGroupsByIds
             End If
 
         Catch ex As Exception
-            ' Exceptions without an inner exception show no message.
-            If ex.InnerException IsNot Nothing Then MsgBox(ex.InnerException.ToString, vbExclamation + vbOKOnly, g_ApplicationTile)
+            ' Exceptions without an inner exception show their own message.
+            If ex.InnerException IsNot Nothing Then MsgBox(ex.InnerException.ToString, vbExclamation + vbOKOnly, g_ApplicationTile) Else MsgBox(ex.Message, vbExclamation + vbOKOnly, g_ApplicationTile)
         End Try
 
     End Sub
