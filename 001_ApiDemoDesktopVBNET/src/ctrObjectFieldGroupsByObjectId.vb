@@ -56,7 +56,7 @@ Public Class ctrObjectFieldGroupsByObjectId
             End If
 
         Catch ex As Exception
-            If ex.InnerException IsNot Nothing Then MsgBox(ex.InnerException.ToString(), MsgBoxStyle.Exclamation, g_ApplicationTile)
+            If ex.InnerException IsNot Nothing Then MsgBox(ex.InnerException.ToString(), MsgBoxStyle.Exclamation, g_ApplicationTile) Else MsgBox(ex.Message, MsgBoxStyle.Exclamation, g_ApplicationTile)
         End Try
     End Sub
 
