@@ -54,7 +54,6 @@ Public Class ctrObjectRecordValues
             grvProperties.Columns.Clear()
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, g_ApplicationTile)
         Finally
-            btnExecute.Enabled = True
             grvProperties.ResumeLayout()
         End Try
     End Sub
@@ -185,6 +184,8 @@ Public Class ctrObjectRecordValues
         Catch ex As Exception
             If ex.InnerException IsNot Nothing Then
                 MsgBox(ex.InnerException.ToString, MsgBoxStyle.Exclamation, g_ApplicationTile)
+            Else
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, g_ApplicationTile)
             End If
         Finally
             btnExecute.Enabled = True
