@@ -103,9 +103,11 @@ Public Class ctrObjectTree
                 MsgBox("You must provide a valid Token!", vbInformation, g_ApplicationTile)
             End If
         Catch ex As Exception
-            ' Only exceptions that carry an inner exception are reported.
+            ' The inner exception is reported when present, otherwise the exception itself.
             If ex.InnerException IsNot Nothing Then
                 MsgBox(ex.InnerException.ToString, vbExclamation, g_ApplicationTile)
+            Else
+                MsgBox(ex.ToString, vbExclamation, g_ApplicationTile)
             End If
         End Try
     End Sub
