@@ -85,9 +85,11 @@ Public Class ctrObjects
             End If
 
         Catch ex As Exception
-            ' Exceptions without an inner exception end without any message.
+            ' Exceptions without an inner exception show their own message.
             If ex.InnerException IsNot Nothing Then
                 MsgBox(ex.InnerException.ToString, MsgBoxStyle.Exclamation, g_ApplicationTile)
+            Else
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, g_ApplicationTile)
             End If
         End Try
 
