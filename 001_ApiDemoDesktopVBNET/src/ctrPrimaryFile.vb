@@ -21,9 +21,9 @@ Public Class ctrPrimaryFile
     End Sub
 
     Private Sub numObjectId_KeyPress(sender As Object, e As KeyPressEventArgs) Handles numObjectId.KeyPress
-        ' Only the characters '0' through '9' reach the control; every other key press is
-        ' discarded.
-        If Convert.ToInt32(e.KeyChar) < 48 Or Convert.ToInt32(e.KeyChar) > 57 Then
+        ' Only the characters '0' through '9' and Backspace reach the control; every other key
+        ' press is discarded.
+        If (Convert.ToInt32(e.KeyChar) < 48 Or Convert.ToInt32(e.KeyChar) > 57) And e.KeyChar <> ControlChars.Back Then
             e.Handled = True
         End If
     End Sub
@@ -77,10 +77,13 @@ Public Class ctrPrimaryFile
                     MsgBox(response.Result.StatusDescription, MsgBoxStyle.Information, g_ApplicationTile)
                 End If
             Catch ex As Exception
-                ' Only exceptions with an inner exception are shown; the button is re-enabled
-                ' either way.
+                ' The inner exception is shown when there is one, otherwise the exception itself;
+                ' the button is re-enabled either way.
                 If ex.InnerException IsNot Nothing Then
                     MsgBox(ex.InnerException.ToString(), MsgBoxStyle.Exclamation, g_ApplicationTile)
+                Else
+                    txtJSON.Text = ""
+                    MsgBox(ex.ToString(), MsgBoxStyle.Exclamation, g_ApplicationTile)
                 End If
             End Try
             btnExecute.Enabled = True
