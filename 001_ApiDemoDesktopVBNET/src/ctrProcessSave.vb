@@ -112,7 +112,7 @@ Public Class ctrProcessSave
     End Sub
 
     ''' <summary>
-    ''' Any exception here ends the method without a message, and the grid may already be partly set
+    ''' Any exception here ends the method with a warning message, and the grid may already be partly set
     ''' up.
     ''' </summary>
     Private Async Sub LoadFields()
@@ -169,7 +169,7 @@ Public Class ctrProcessSave
                         For Each column As DataGridViewColumn In Me.grdResult.Columns
                             ' Each name here must match a column of the converted table. A missing
                             ' name makes the lookup return Nothing, and the rest of the setup
-                            ' stops at the silent Catch.
+                            ' stops at the Catch, which shows a warning.
                             Me.grdResult.Columns("Values").ReadOnly = False
                             Me.grdResult.Columns("Values").Visible = True
                             Me.grdResult.Columns("type_id").ReadOnly = True
@@ -195,7 +195,7 @@ Public Class ctrProcessSave
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
 
     End Sub
