@@ -28,7 +28,7 @@ Public Class ctrProjectStages
 
     Private Async Sub GetStages()
 
-        ' Any failure, including invalid JSON, ends silently here with no message.
+        ' Any failure, including invalid JSON, ends here with an error message.
         Try
 
             Dim strAccessToken As String = Helpers.UToken
@@ -72,7 +72,8 @@ Public Class ctrProjectStages
             End If
 
         Catch ex As Exception
-            'Do nothing just finish
+            'Tell the user the request did not complete
+            MessageBox.Show("An error occurred. Please Try Again!" & Environment.NewLine & ex.Message, modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
 
     End Sub
