@@ -22,7 +22,7 @@ Public Class ctrProjectTemplates
     End Sub
 
     Private Async Sub GetTemplates()
-        ' Any exception from the request or from parsing ends the call without a message.
+        ' Any exception from the request or from parsing ends the call with an error message.
         Try
             Dim m_Token As String = Helpers.UToken
 
@@ -37,7 +37,7 @@ Public Class ctrProjectTemplates
                     Me.txtJSON.Text = Newtonsoft.Json.Linq.JToken.Parse(dtGetTemplates.Body).ToString(Newtonsoft.Json.Formatting.Indented)
 
                     Dim listResult = Newtonsoft.Json.JsonConvert.DeserializeObject(Of List(Of ProjectTemplatesResourceModel))(dtGetTemplates.Body)
-                    Dim list = listResult.ToList
+                    Dim list = If(listResult Is Nothing, Nothing, listResult.ToList)
 
                     If list IsNot Nothing Then
                         ' An empty list leaves the grid showing its previous data.
@@ -59,6 +59,7 @@ Public Class ctrProjectTemplates
             End If
 
         Catch ex As Exception
+            MessageBox.Show("An error occurred. Please Try Again!" & vbCrLf & ex.Message, g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
     End Sub
 
