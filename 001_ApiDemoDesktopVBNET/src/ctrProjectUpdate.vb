@@ -195,6 +195,7 @@ Public Class ctrProjectUpdate
             End If
 
         Catch exc As Exception
+            MessageBox.Show(exc.Message, g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
 
     End Sub
