@@ -71,10 +71,11 @@ Public Class ctrPropertyCardStructureByID
                         End If
                     End If
                 Else
-                    Call MessageBox.Show("You must provide a valid Token!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
-                Exit Sub
-
+                    Call MessageBox.Show("An error occurred. Please Try Again!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
+            Else
+                Call MessageBox.Show("You must provide a valid Token!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
 
             End If
         Catch ex As Exception
