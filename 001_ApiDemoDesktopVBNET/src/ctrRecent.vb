@@ -46,13 +46,15 @@ Public Class ctrRecent
                         MsgBox(Helpers.GetErrorMessage(response), MsgBoxStyle.Information, g_ApplicationTile)
                     End If
                 Else
-                    MsgBox("You must provide a valid Token!", MsgBoxStyle.Information, g_ApplicationTile)
+                    MsgBox(Helpers.GetErrorMessage(response), MsgBoxStyle.Information, g_ApplicationTile)
                     Exit Sub
                 End If
+            Else
+                MsgBox("You must provide a valid Token!", MsgBoxStyle.Information, g_ApplicationTile)
             End If
         Catch exc As Exception
-            ' Only exceptions with an inner exception are reported; others end silently.
-            If exc.InnerException IsNot Nothing Then MsgBox(exc.InnerException.ToString, MsgBoxStyle.Exclamation, g_ApplicationTile)
+            ' The inner exception is reported when present; otherwise the exception's own message.
+            If exc.InnerException IsNot Nothing Then MsgBox(exc.InnerException.ToString, MsgBoxStyle.Exclamation, g_ApplicationTile) Else MsgBox(exc.Message, MsgBoxStyle.Exclamation, g_ApplicationTile)
         End Try
 
 
