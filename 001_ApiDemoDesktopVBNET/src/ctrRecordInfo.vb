@@ -42,7 +42,7 @@ Public Class ctrRecordInfo
 
             Dim strUToken As String = Helpers.UToken
 
-            ' With no token the click does nothing and shows no message.
+            ' With no token the click shows a message and sends no request.
             If Not String.IsNullOrEmpty(strUToken) Then
 
                 Dim oParams = New With {.object_id = numObjectId.Value, .record_id = numRecordId.Value}
@@ -70,10 +70,14 @@ Public Class ctrRecordInfo
 
                 Else
 
-                    MessageBox.Show("You must provide a valid Token!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show("An error occurred. Please Try Again!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     Exit Sub
 
                 End If
+
+            Else
+
+                MessageBox.Show("You must provide a valid Token!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
 
             End If
 
