@@ -103,6 +103,8 @@ Public Class ctrRecordUpdate
                 Else
                     MessageBox.Show("You must provide a valid Token!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
+            Else
+                MessageBox.Show("You must provide a valid Token!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Catch ex As Exception
             Dim message As String = ex.Message
@@ -170,6 +172,7 @@ Public Class ctrRecordUpdate
             End If
         Catch ex As Exception
             Dim message As String = ex.Message
+            MessageBox.Show(message, g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
     Private Async Sub BtnGetFields_Click(sender As Object, e As EventArgs) Handles BtnGetFields.Click
