@@ -67,6 +67,8 @@ Public Class ctrReferenceFolder
         Catch ex As Exception
             If ex.InnerException IsNot Nothing Then
                 MsgBox(ex.InnerException.ToString(), vbExclamation, g_ApplicationTile)
+            Else
+                MsgBox(ex.Message, vbExclamation, g_ApplicationTile)
             End If
         End Try
 
