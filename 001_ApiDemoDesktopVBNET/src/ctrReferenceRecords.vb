@@ -52,11 +52,13 @@ Public Class ctrReferenceRecords
                         MsgBox(Helpers.GetErrorMessage(l_objResponse), vbInformation, g_ApplicationTile)
                     End If
                 Else
-                    MsgBox("You must provide a valid Token!", vbInformation, g_ApplicationTile)
+                    MsgBox(Helpers.GetErrorMessage(l_objResponse), vbInformation, g_ApplicationTile)
                 End If
+            Else
+                MsgBox("You must provide a valid Token!", vbInformation, g_ApplicationTile)
             End If
         Catch ex As Exception
-            If ex.InnerException IsNot Nothing Then MsgBox(ex.InnerException.ToString(), vbExclamation, g_ApplicationTile)
+            If ex.InnerException IsNot Nothing Then MsgBox(ex.InnerException.ToString(), vbExclamation, g_ApplicationTile) Else MsgBox(ex.Message, vbExclamation, g_ApplicationTile)
         End Try
     End Sub
 #End Region
