@@ -37,13 +37,17 @@ Public Class ctrRelatedFiles
                         MsgBox(Helpers.GetErrorMessage(response), MsgBoxStyle.Information, g_ApplicationTile)
                     End If
                 Else
-                    MsgBox("You must provide a valid Token!", MsgBoxStyle.Information, g_ApplicationTile)
+                    MsgBox(Helpers.GetErrorMessage(response), MsgBoxStyle.Information, g_ApplicationTile)
                     Exit Sub
                 End If
+            Else
+                MsgBox("You must provide a valid Token!", MsgBoxStyle.Information, g_ApplicationTile)
             End If
         Catch ex As Exception
             If (ex.InnerException IsNot Nothing) Then
                 MsgBox(ex.InnerException.ToString(), MsgBoxStyle.Exclamation, g_ApplicationTile)
+            Else
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, g_ApplicationTile)
             End If
         End Try
     End Sub
