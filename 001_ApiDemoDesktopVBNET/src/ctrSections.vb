@@ -53,11 +53,13 @@ Public Class ctrSections
                         MsgBox(Helpers.GetErrorMessage(result), MsgBoxStyle.Information, g_ApplicationTile)
                     End If
                 Else
-                    MsgBox("You must provide a valid Token!", MsgBoxStyle.Information, g_ApplicationTile)
+                    MsgBox(Helpers.GetErrorMessage(result), MsgBoxStyle.Information, g_ApplicationTile)
                 End If
+            Else
+                MsgBox("You must provide a valid Token!", MsgBoxStyle.Information, g_ApplicationTile)
             End If
         Catch ex As Exception
-            If ex.InnerException IsNot Nothing Then MsgBox(ex.InnerException.ToString, MsgBoxStyle.Exclamation, g_ApplicationTile)
+            MsgBox(If(ex.InnerException IsNot Nothing, ex.InnerException.ToString, ex.ToString), MsgBoxStyle.Exclamation, g_ApplicationTile)
         End Try
     End Sub
 End Class
