@@ -79,6 +79,8 @@ Public Class ctrShortcuts
         Catch ex As Exception
             If ex.InnerException IsNot Nothing Then
                 MsgBox(ex.InnerException.ToString, vbExclamation, g_ApplicationTile)
+            Else
+                MsgBox(ex.Message, vbExclamation, g_ApplicationTile)
             End If
         End Try
 
