@@ -70,6 +70,8 @@ Public Class ctrSimpleFieldSearch
         Catch ex As Exception
             If ex.InnerException IsNot Nothing Then
                 MsgBox(ex.InnerException.ToString, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, g_ApplicationTile)
+            Else
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, g_ApplicationTile)
             End If
 
         End Try
