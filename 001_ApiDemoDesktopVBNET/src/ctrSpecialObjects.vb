@@ -22,7 +22,7 @@ Public Class ctrSpecialObjects
 
     Private Async Sub btnExecute_Click(sender As Object, e As EventArgs) Handles btnExecute.Click
         ' Only the JSON text is cleared here; the tree keeps the previous result until a reply
-        ' deserializes, so a failed request leaves old groups showing.
+        ' deserializes, so a reply without a usable list leaves old groups showing.
         txtJSON.Clear()
         Try
             Dim token As String = Helpers.UToken
@@ -56,14 +56,17 @@ Public Class ctrSpecialObjects
                         MsgBox(Helpers.GetErrorMessage(response), MsgBoxStyle.Information, g_ApplicationTile)
                     End If
                 Else
-                    MsgBox("You must provide a valid Token!", MsgBoxStyle.Information, g_ApplicationTile)
+                    MsgBox(Helpers.GetErrorMessage(response), MsgBoxStyle.Information, g_ApplicationTile)
                 End If
+            Else
+                MsgBox("You must provide a valid Token!", MsgBoxStyle.Information, g_ApplicationTile)
             End If
 
         Catch ex As Exception
-            ' Only exceptions that carry an inner exception are shown; any other is caught without
-            ' a message.
-            If ex.InnerException IsNot Nothing Then MsgBox(ex.InnerException.ToString(), MsgBoxStyle.Exclamation, g_ApplicationTile)
+            ' The tree is cleared and the inner exception is shown when present; otherwise the
+            ' exception itself is shown.
+            treeResult.Nodes.Clear()
+            MsgBox(If(ex.InnerException, ex).ToString(), MsgBoxStyle.Exclamation, g_ApplicationTile)
         End Try
     End Sub
 End Class
