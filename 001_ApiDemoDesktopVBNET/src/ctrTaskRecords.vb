@@ -64,12 +64,16 @@ Public Class ctrTaskRecords
                         MsgBox(Me.Helpers.GetErrorMessage(r), MsgBoxStyle.Information, g_ApplicationTile)
                     End If
                 Else
-                    MsgBox("You must provide a valid Token!", MsgBoxStyle.Information, g_ApplicationTile)
+                    MsgBox(Me.Helpers.GetErrorMessage(r), MsgBoxStyle.Information, g_ApplicationTile)
                 End If
+            Else
+                MsgBox("You must provide a valid Token!", MsgBoxStyle.Information, g_ApplicationTile)
             End If
         Catch ex As Exception
             If ex.InnerException IsNot Nothing Then
                 MsgBox(ex.InnerException.ToString(), MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, g_ApplicationTile)
+            Else
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, g_ApplicationTile)
             End If
         End Try
     End Sub
