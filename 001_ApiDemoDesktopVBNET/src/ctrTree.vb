@@ -25,7 +25,7 @@ Public Class ctrTree
 
         Try
             Dim Token As String = Helpers.UToken
-            ' Without a token no request is sent and nothing is shown.
+            ' Without a token no request is sent.
             If Not String.IsNullOrEmpty(Token) Then
                 Dim Response As AsyncMethods.WebRequest.Response = Await Helpers.GetResponse(Of Object)(Nothing, "Tasks/Tree?", "", False)
                 If Response.Body IsNot Nothing Then
@@ -43,12 +43,16 @@ Public Class ctrTree
                         MsgBox(Helpers.GetErrorMessage(Response), MsgBoxStyle.Information, g_ApplicationTile)
                     End If
                 Else
-                    MsgBox("You must provide a valid Token!", MsgBoxStyle.Information, g_ApplicationTile)
+                    MsgBox(Helpers.GetErrorMessage(Response), MsgBoxStyle.Information, g_ApplicationTile)
                 End If
+            Else
+                MsgBox("You must provide a valid Token!", MsgBoxStyle.Information, g_ApplicationTile)
             End If
         Catch ex As Exception
             If ex.InnerException IsNot Nothing Then
                 MsgBox(ex.InnerException.ToString, MsgBoxStyle.Exclamation, g_ApplicationTile)
+            Else
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, g_ApplicationTile)
             End If
         End Try
 
