@@ -44,10 +44,11 @@ Public Class ctrVariants
 
         Catch ex As Exception
 
-            ' Only exceptions with an inner exception are shown; any other exception ends the
-            ' click without a message.
+            ' The inner exception is shown when present; otherwise the exception itself is shown.
             If ex.InnerException IsNot Nothing Then
                 MsgBox(ex.InnerException.ToString(), MsgBoxStyle.Exclamation, g_ApplicationTile)
+            Else
+                MsgBox(ex.ToString(), MsgBoxStyle.Exclamation, g_ApplicationTile)
             End If
 
         End Try
