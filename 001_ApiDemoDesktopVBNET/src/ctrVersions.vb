@@ -28,8 +28,8 @@ Public Class ctrVersions
                 MsgBox("You must provide a valid Token!", MsgBoxStyle.Information, g_ApplicationTile)
             End If
         Catch ex As Exception
-            ' Exceptions without an inner exception show no message.
-            If ex.InnerException IsNot Nothing Then MsgBox(ex.InnerException.ToString, MsgBoxStyle.Exclamation, g_ApplicationTile)
+            ' Exceptions without an inner exception show their own message.
+            If ex.InnerException IsNot Nothing Then MsgBox(ex.InnerException.ToString, MsgBoxStyle.Exclamation, g_ApplicationTile) Else MsgBox(ex.Message, MsgBoxStyle.Exclamation, g_ApplicationTile)
         End Try
     End Sub
 End Class
