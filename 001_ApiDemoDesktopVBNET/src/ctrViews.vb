@@ -25,9 +25,11 @@ Public Class ctrViews
                 Exit Sub
             End If
         Catch ex As Exception
-            ' Only exceptions with an inner exception are reported; others end the click silently.
+            ' Inner exceptions are reported in full; others by their message.
             If ex.InnerException IsNot Nothing Then
                 MsgBox(ex.InnerException.ToString, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, g_ApplicationTile)
+            Else
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, g_ApplicationTile)
             End If
         End Try
     End Sub
