@@ -169,11 +169,11 @@ Public Class ctrWhereUsedSingleLevel
 
                                         For Each treeItem In resData
                                             If Not itemInserted.Contains(treeItem.key_id) Then
-                                                ' Rows are matched against the p_key_id of the
-                                                ' expanded node, not its own key. Those rows go
+                                                ' Rows are matched against the expanded node's
+                                                ' own key. Those rows go
                                                 ' directly under the clicked node; the rest are
                                                 ' placed by AddChildren.
-                                                If (treeItem.p_key_id = parentKey) Then
+                                                If (treeItem.p_key_id = selectedKey) Then
                                                     Dim newNodeName = $"{treeItem.system_obj_nbs} - ({treeItem.system_obj_description})"
                                                     currentClickNode.Nodes.Add(treeItem.key_id, newNodeName)
                                                     itemInserted.Add(treeItem.key_id)
@@ -193,7 +193,7 @@ Public Class ctrWhereUsedSingleLevel
                                         End If
                                         btnExecute.Enabled = True
                                     Else
-                                        e.Cancel = True
+                                        currentClickNode.Collapse()
                                     End If
                                 End If
                             End If
