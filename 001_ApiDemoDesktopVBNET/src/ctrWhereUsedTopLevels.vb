@@ -228,7 +228,7 @@ Public Class ctrWhereUsedTopLevels
 
                                         btnExecute.Enabled = True
                                     Else
-                                        e.Cancel = True
+                                        parentTreeNode.Collapse()
                                     End If
                                 End If
                             End If
