@@ -27,10 +27,13 @@ Public Class frmSettings
                 If response.Body IsNot Nothing Then
                     ' Set before the registry write, so a failed write still changes the in-memory
                     ' address.
-                    g_address = txtAddress.Text
-                    Microsoft.Win32.Registry.SetValue(g_RegistryAddress, "Address", txtAddress.Text)
+                    g_address = address
+                    Microsoft.Win32.Registry.SetValue(g_RegistryAddress, "Address", address)
 
                     MessageBox.Show("Saved Successfully!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    Me.Close()
+                Else
+                    MessageBox.Show("Url is not valid!" & vbCrLf & vbCrLf & "Example: http://localhost:8888/api/", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
             Else
                 MessageBox.Show("Url is not valid!" & vbCrLf & vbCrLf & "Example: http://localhost:8888/api/", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -38,9 +41,6 @@ Public Class frmSettings
         Catch ex As Exception
             MessageBox.Show("The address was not saved in the registry. Check that the address is correct or try running the application 'As Administrator'." & vbCrLf & vbCrLf & "Example: http://localhost:8888/api/", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
-
-        ' Runs on every path, including empty input and errors.
-        Me.Close()
     End Sub
 
 End Class
