@@ -153,15 +153,15 @@ Public Class Form1
             Dim strUrlRequest As String = GetUrlFromObject(Of Object)(objAuthenticate, "Authentication/Authenticate?")
 
             'New HttpClient
-            Dim cli As HttpClient = New HttpClient
+            Using cli As HttpClient = New HttpClient
 
             'New HttpRequestMessage
-            Dim req As HttpRequestMessage = New HttpRequestMessage
+            Using req As HttpRequestMessage = New HttpRequestMessage
             req.Method = HttpMethod.Post
             req.RequestUri = New Uri(strUrlRequest)
 
             'HttpResponseMessage
-            Dim res As HttpResponseMessage = Await cli.SendAsync(req)
+            Using res As HttpResponseMessage = Await cli.SendAsync(req)
 
             'Check response
             If res.StatusCode = HttpStatusCode.OK Then
@@ -194,6 +194,10 @@ Public Class Form1
                 MsgBox("An error occurred. Please try again!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, strApplicationTitle)
 
             End If
+
+            End Using
+            End Using
+            End Using
 
         Catch ex As Exception
 
@@ -261,7 +265,7 @@ Public Class Form1
             Dim strUrlRequest As String = strApiURL & "Objects/Objects"
 
             'New HttpClient
-            Dim cli As HttpClient = New HttpClient
+            Using cli As HttpClient = New HttpClient
 
             'New HttpRequestMessage, used to set Http method, endpoint and header
             Dim req As HttpRequestMessage = New HttpRequestMessage
@@ -272,7 +276,7 @@ Public Class Form1
             req.Headers.Add("Authorization", strApiToken)
 
             'HttpResponseMessage
-            Dim res As HttpResponseMessage = Await cli.SendAsync(req)
+            Using res As HttpResponseMessage = Await cli.SendAsync(req)
 
             'Check response
             If res.StatusCode = HttpStatusCode.OK Then
@@ -288,6 +292,9 @@ Public Class Form1
                 MsgBox("An error occurred. Please try again!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, strApplicationTitle)
 
             End If
+
+            End Using
+            End Using
 
         Catch ex As Exception
 
@@ -349,7 +356,7 @@ Public Class Form1
             Dim strUrlRequest As String = GetUrlFromObject(Of Object)(objPayload, "Objects/ObjectRecords?")
 
             'New HttpClient
-            Dim cli As HttpClient = New HttpClient
+            Using cli As HttpClient = New HttpClient
 
             'New HttpRequestMessage, used to set Http method, endpoint and header
             Dim req As HttpRequestMessage = New HttpRequestMessage
@@ -360,7 +367,7 @@ Public Class Form1
             req.Headers.Add("Authorization", strApiToken)
 
             'HttpResponseMessage
-            Dim res As HttpResponseMessage = Await cli.SendAsync(req)
+            Using res As HttpResponseMessage = Await cli.SendAsync(req)
 
             'Check response
             If res.StatusCode = HttpStatusCode.OK Then
@@ -376,6 +383,9 @@ Public Class Form1
                 MsgBox("An error occurred. Please try again!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, strApplicationTitle)
 
             End If
+
+            End Using
+            End Using
 
         Catch ex As Exception
 
