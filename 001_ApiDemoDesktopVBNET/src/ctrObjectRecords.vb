@@ -41,8 +41,6 @@ Public Class ctrObjectRecords
         Catch ex As Exception
             grvProperties.Columns.Clear()
 
-            btnExecute.Enabled = True
-
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, g_ApplicationTile)
 
         Finally
@@ -217,6 +215,8 @@ Public Class ctrObjectRecords
 
             If ex.InnerException IsNot Nothing Then
                 MsgBox(ex.InnerException.ToString, MsgBoxStyle.Exclamation, g_ApplicationTile)
+            Else
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, g_ApplicationTile)
             End If
         Finally
             btnExecute.Enabled = True

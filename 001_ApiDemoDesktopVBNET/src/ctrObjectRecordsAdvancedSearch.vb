@@ -59,7 +59,6 @@ Public Class ctrObjectRecordsAdvancedSearch
             End If
         Catch ex As Exception
             grvProperties.Columns.Clear()
-            btnExecute.Enabled = True
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, g_ApplicationTile)
         Finally
             grvProperties.ResumeLayout()
@@ -250,6 +249,8 @@ Public Class ctrObjectRecordsAdvancedSearch
             grvProperties.Columns.Clear()
             If ex.InnerException IsNot Nothing Then
                 MsgBox(ex.InnerException.ToString, MsgBoxStyle.Exclamation, g_ApplicationTile)
+            Else
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, g_ApplicationTile)
             End If
         Finally
             'the end of the GET process; so enable the controls again

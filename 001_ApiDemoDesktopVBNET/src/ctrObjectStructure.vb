@@ -120,6 +120,8 @@ Public Class ctrObjectStructure
         Catch ex As Exception
             If Not ex.InnerException Is Nothing Then
                 MsgBox(ex.InnerException.ToString(), MsgBoxStyle.Exclamation, g_ApplicationTile)
+            Else
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, g_ApplicationTile)
             End If
         Finally
             If Not populating Then Helpers.ShowLoading(False, Me)

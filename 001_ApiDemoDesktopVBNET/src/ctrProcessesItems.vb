@@ -66,7 +66,6 @@ Public Class ctrProcessesItems
             End If
         Catch ex As Exception
             grvProperties.Columns.Clear()
-            btnExecute.Enabled = True
             MsgBox(ex.Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, modGeneral.g_ApplicationTile)
         Finally
             grvProperties.ResumeLayout()
@@ -264,10 +263,12 @@ Public Class ctrProcessesItems
             grvProcessItems.Columns.Clear()
             grvProperties.Columns.Clear()
 
-            ' Only exceptions that have an inner exception are reported. Any other failure, such
-            ' as invalid JSON in JToken.Parse, just leaves the grids empty.
+            ' An inner exception is reported when there is one; any other failure, such as
+            ' invalid JSON in JToken.Parse, reports its own message.
             If ex.InnerException IsNot Nothing Then
                 MsgBox(ex.InnerException.ToString, MsgBoxStyle.Exclamation, g_ApplicationTile)
+            Else
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, g_ApplicationTile)
             End If
 
         Finally
