@@ -226,7 +226,7 @@ Public Class ctrCaseSave
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
     End Sub
 End Class

@@ -157,6 +157,7 @@ Public Class ctrCaseUpdate
                 MessageBox.Show("You must provide a valid Token!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 

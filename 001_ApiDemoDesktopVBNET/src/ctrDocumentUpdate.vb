@@ -128,7 +128,7 @@ Public Class ctrDocumentUpdate
                     Dim objResources As List(Of GroupsAndFieldsResourceModel) = JsonConvert.DeserializeObject(Of List(Of GroupsAndFieldsResourceModel))(objResult.Body)
 
                     ' A group whose properties is null makes SelectMany throw. The catch below
-                    ' swallows it without a message, and the grid keeps its old contents.
+                    ' shows its message, and the grid keeps its old contents.
                     Dim PropertyFieldResources As List(Of PropertyFieldResourcesModel) = objResources.SelectMany(Function(x) x.properties).ToList
 
                     If PropertyFieldResources IsNot Nothing Then
@@ -189,6 +189,7 @@ Public Class ctrDocumentUpdate
                 MessageBox.Show("You must provide a valid Token!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return
         End Try
     End Sub

@@ -169,7 +169,7 @@ Public Class ctrProcessUpdate
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 

@@ -200,7 +200,7 @@ Public Class ctrProjectSave
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
 
     End Sub
