@@ -47,7 +47,7 @@ Public Class ctrFieldInfo
 
             Dim m_strToken As String = Helpers.UToken
 
-            ' With no token nothing is requested and no message is shown.
+            ' With no token nothing is requested and a message asks for one.
             If String.IsNullOrEmpty(m_strToken) = False Then
 
                 Dim oParameters = New With {.object_id = Me.numObjectId.Value, .field_id = Me.numFieldId.Value}
@@ -77,10 +77,11 @@ Public Class ctrFieldInfo
                     End If
 
                 Else
-                    MessageBox.Show("You must provide a valid Token!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
-                    Exit Sub
+                    MessageBox.Show("An error occurred. Please Try Again!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
 
+            Else
+                MessageBox.Show("You must provide a valid Token!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
 
         Catch ex As Exception

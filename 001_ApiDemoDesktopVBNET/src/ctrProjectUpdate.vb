@@ -73,7 +73,10 @@ Public Class ctrProjectUpdate
 
             Dim g_UserToken As String = Helpers.UToken
 
-            If String.IsNullOrEmpty(g_UserToken) Then Exit Sub
+            If String.IsNullOrEmpty(g_UserToken) Then
+                MessageBox.Show("You must provide a valid Token!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+                Exit Sub
+            End If
 
             Dim ListOfProperties As New List(Of PropertyCardFieldsParameters)
             For Each row As DataGridViewRow In grdResult.Rows
@@ -90,7 +93,6 @@ Public Class ctrProjectUpdate
             Dim _body = New With {.object_id = numObjectId.Value, .record_guid = txtRecordGuid.Text, .thumbnail = tblThumbnail.Text.ToFileBytes, .fields = ListOfProperties}
             Dim _response = Await Helpers.GetResponse(Of Object)(_body, "PropertyCard/UpdateProject", "", True)
 
-            ' A missing ResultInsert is reported as a token problem.
             If _response.ResultInsert IsNot Nothing Then
                 Dim _httpContent = _response.ResultInsert.Content
 
@@ -112,7 +114,7 @@ Public Class ctrProjectUpdate
                 End If
 
             Else
-                MessageBox.Show("You must provide a valid Token!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+                MessageBox.Show("An error occurred. Please Try Again!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
             End If
 
         Catch exc As Exception

@@ -51,7 +51,7 @@ Public Class ctrPropertyCardStructureSettings
 
         Try
             Dim strUToken As String = Helpers.UToken
-            ' With an empty token nothing is requested and no message is shown.
+            ' With an empty token nothing is requested and a message asks for one.
             If Not String.IsNullOrEmpty(strUToken) Then
                 Dim Parameters = New With {.objectId = numObjectId.Value,
                                            .recordGuid = txtRecordGuid.Text,
@@ -71,11 +71,13 @@ Public Class ctrPropertyCardStructureSettings
                             End If
                         End If
                     Else
-                        MessageBox.Show("You must provide a valid Token!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        MessageBox.Show("An error occurred. Please Try Again!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
                 Else
                     MessageBox.Show("RecordGuid is required", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
+            Else
+                MessageBox.Show("You must provide a valid Token!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message, g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Warning)

@@ -81,8 +81,6 @@ Public Class ctrRecordUpdate
                 }
 
                 Dim Resp As AsyncMethods.WebRequest.Response = Await Helpers.GetResponse(Of Object)(Param, "PropertyCard/UpdateRecord", "", True)
-                ' A missing ResultInsert is reported as a token problem, while an empty body is
-                ' reported as a general error.
                 If Resp.ResultInsert IsNot Nothing Then
                     Dim it As HttpContent = Resp.ResultInsert.Content
                     Dim strBody As String = Await it.ReadAsStringAsync()
@@ -101,7 +99,7 @@ Public Class ctrRecordUpdate
                         MessageBox.Show("An error occurred. Please Try Again!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     End If
                 Else
-                    MessageBox.Show("You must provide a valid Token!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show("An error occurred. Please Try Again!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
             Else
                 MessageBox.Show("You must provide a valid Token!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
