@@ -209,9 +209,9 @@ Public Class ctrWhereUsedTopLevels
                                         For Each item In bomTree
                                             If Not itemInserted.Contains(item.key_id) Then
                                                 ' Only items whose p_key_id equals the expanded
-                                                ' node's own p_key_id go directly under it. The rest
+                                                ' node's own key go directly under it. The rest
                                                 ' are placed by AddChildren.
-                                                If item.p_key_id = parentId Then
+                                                If item.p_key_id = keyId Then
                                                     parentTreeNode.Nodes.Add(item.key_id, String.Format("{0} - ({1})", item.system_obj_nbs, item.system_obj_description))
                                                     itemInserted.Add(item.key_id)
                                                 Else
