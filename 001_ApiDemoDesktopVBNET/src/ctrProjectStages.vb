@@ -46,7 +46,7 @@ Public Class ctrProjectStages
                     Me.txtJSON.Text = Newtonsoft.Json.Linq.JToken.Parse(oResponse.Body).ToString(Newtonsoft.Json.Formatting.Indented)
 
                     Dim oResourceModel = Newtonsoft.Json.JsonConvert.DeserializeObject(Of List(Of ProjectStagesResourceModel))(oResponse.Body)
-                    Dim oList = oResourceModel.ToList()
+                    Dim oList = If(oResourceModel Is Nothing, Nothing, oResourceModel.ToList())
 
                     ' An empty list leaves the grid showing the previous result, while the JSON
                     ' tab is already updated.
