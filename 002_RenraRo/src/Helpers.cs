@@ -296,7 +296,7 @@ public class Helpers
                 if (!exists)
                     Directory.CreateDirectory(path);
 
-                var extension = response.Result.ContentType.Split('/').Last();
+                var extension = response.Result.ContentType.Split(';')[0].Trim().Split('/').Last();
 
                 FileInfo file = new FileInfo(Path.Combine(path, fileName + "." + extension));
                 // The combined file name could climb out of path through ".." or a rooted name, so
