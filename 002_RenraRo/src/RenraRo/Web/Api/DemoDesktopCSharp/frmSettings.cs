@@ -33,14 +33,16 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp
                     string queryUrl = urlToInsert + endopint + "value=" + urlToInsert;
                     Response response = await modRequest.PostAsync(queryUrl, null);
 
-                    // The registry is written only when the reply has a body; a null body shows no
-                    // message at all.
+                    // The registry is written only when the reply has a body.
                     if (response.Body != null)
                     {
-                        // The untrimmed box text is stored, not the trimmed value sent to the
-                        // service.
-                        Registry.SetValue(modGeneral.g_RegistryAddress, "Address", txtAddress.Text);
+                        Registry.SetValue(modGeneral.g_RegistryAddress, "Address", urlToInsert);
                         MessageBox.Show(modGeneral.g_strSavedSuccessfully, modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information);
+                        Close();
+                    }
+                    else
+                    {
+                        MessageBox.Show(modGeneral.g_strUrlIsNotValid + Environment.NewLine + Environment.NewLine + modGeneral.g_strExample, modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information);
                     }
                 }
                 else
@@ -54,9 +56,6 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp
                 // combined message.
                 MessageBox.Show(modGeneral.g_strAddressNotSaved + Environment.NewLine + Environment.NewLine + modGeneral.g_strExample, modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information);
             }
-
-            // The window closes after every path, including errors and an empty address.
-            Close();
         }
 
         private void btnCancel_Click(System.Object sender, EventArgs e)
