@@ -225,8 +225,6 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls.BOM
                         viewName = txtViewName.Text
                     };
                     Response response = await Helpers.GetResponse<object>(parameters, "BOM/SaveBomChanges", "", true);
-                    // When ResultInsert is null, the token message is shown even though the token
-                    // check above already passed.
                     if (response.ResultInsert is object)
                     {
                         System.Net.Http.HttpContent responseContent = response.ResultInsert.Content;
@@ -248,8 +246,10 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls.BOM
                         }
                     }
                     else
-                        MessageBox.Show(modGeneral.g_strYouMustProvideAValidToken, modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information);
+                        MessageBox.Show(modGeneral.g_strAnErrorOccurredPleaseTryAgain, modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information);
                 }
+                else
+                    MessageBox.Show(modGeneral.g_strYouMustProvideAValidToken, modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information);
             }
             catch (Exception ex)
             {
