@@ -238,8 +238,9 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls.PropertyCard
                 else
                     MessageBox.Show(g_strYouMustProvideAValidToken, g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information);
             }
-            catch (Exception)
+            catch (Exception ex)
             {
+                MessageBox.Show(ex.Message, g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Warning);
             }
         }
 
