@@ -31,7 +31,6 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls
             try
             {
                 string token = Helpers.UToken;
-                // An empty token skips the call without any message.
                 if (!string.IsNullOrEmpty(token))
                 {
                     // numObjectId is limited to 1 to 1000000 by the designer, so B is always in
@@ -58,10 +57,13 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls
                     }
                     else
                     {
-                        // Shown whenever the reply body is null, not only when the token is bad.
-                        MessageBox.Show(modGeneral.g_strYouMustProvideAValidToken, modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information);
+                        MessageBox.Show(modGeneral.g_strAnErrorOccurredPleaseTryAgain, modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information);
                         return;
                     }
+                }
+                else
+                {
+                    MessageBox.Show(modGeneral.g_strYouMustProvideAValidToken, modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information);
                 }
             }
             catch (Exception ex)
