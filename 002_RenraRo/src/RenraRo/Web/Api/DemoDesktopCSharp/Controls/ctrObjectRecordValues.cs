@@ -166,7 +166,6 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls
       }
       finally
       {
-        btnExecute.Enabled = true;
         grvProperties.ResumeLayout();
       }
     }
