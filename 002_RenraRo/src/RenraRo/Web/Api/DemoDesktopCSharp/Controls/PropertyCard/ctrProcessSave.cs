@@ -154,7 +154,7 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls.PropertyCard
 
         /// <summary>
         /// Fills the grid with every field of every group for the chosen object and record. Errors
-        /// are swallowed, so a failed load leaves the grid as it was.
+        /// are shown in a message box, and a failed load leaves the grid as it was.
         /// </summary>
         private async void LoadFields()
         {
@@ -236,9 +236,9 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls.PropertyCard
                 else
                     System.Windows.Forms.MessageBox.Show(modGeneral.g_strYouMustProvideAValidToken, modGeneral.g_ApplicationTile, MessageBoxButtons.OK, System.Windows.Forms.MessageBoxIcon.Asterisk);
             }
-            catch (Exception)
+            catch (Exception ex)
             {
-                // do nothing
+                System.Windows.Forms.MessageBox.Show(ex.Message, modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Exclamation);
             }
         }
 
