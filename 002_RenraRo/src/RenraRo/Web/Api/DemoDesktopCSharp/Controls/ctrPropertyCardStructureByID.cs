@@ -57,10 +57,14 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls
                     }
                     else
                     {
-                        // Reached when the body is null or empty; with no token, nothing is shown.
-                        MessageBox.Show(RenraRo.Web.Api.DemoDesktopCSharp.Shared.modGeneral.g_strYouMustProvideAValidToken, RenraRo.Web.Api.DemoDesktopCSharp.Shared.modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information);
+                        // Reached when the body is null or empty.
+                        MessageBox.Show(RenraRo.Web.Api.DemoDesktopCSharp.Shared.modGeneral.g_strAnErrorOccurredPleaseTryAgain, RenraRo.Web.Api.DemoDesktopCSharp.Shared.modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information);
                         return;
                     }
+                }
+                else
+                {
+                    MessageBox.Show(RenraRo.Web.Api.DemoDesktopCSharp.Shared.modGeneral.g_strYouMustProvideAValidToken, RenraRo.Web.Api.DemoDesktopCSharp.Shared.modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information);
                 }
             }
             catch(Exception ex)
