@@ -37,7 +37,7 @@ public partial class ctrRecordInfo : UserControl
 
         try
         {
-            // With no token the click does nothing and shows no message.
+            // With no token the click shows a message and sends no request.
             if (!string.IsNullOrEmpty(UToken))
             {
                 var parameters = new
@@ -75,12 +75,15 @@ public partial class ctrRecordInfo : UserControl
                 }
                 else
                 {
-                    // A null body is reported as a token problem, whatever the actual cause of the
-                    // failure.
-                    MessageBox.Show(modGeneral.g_strYouMustProvideAValidToken, modGeneral.g_ApplicationTile,
+                    MessageBox.Show(modGeneral.g_strAnErrorOccurredPleaseTryAgain, modGeneral.g_ApplicationTile,
                         MessageBoxButtons.OK, MessageBoxIcon.Information);
                     return;
                 }
+            }
+            else
+            {
+                MessageBox.Show(modGeneral.g_strYouMustProvideAValidToken, modGeneral.g_ApplicationTile,
+                    MessageBoxButtons.OK, MessageBoxIcon.Information);
             }
         }
         catch (Exception ex)
