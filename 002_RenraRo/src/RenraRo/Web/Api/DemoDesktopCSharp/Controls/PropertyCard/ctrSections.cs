@@ -28,7 +28,7 @@ public partial class ctrSections : UserControl
         grdResult.Columns.Clear();
         try
         {
-            // With no token the click does nothing and shows no message.
+            // With no token the click shows a message and sends no request.
             if (!string.IsNullOrEmpty(UToken))
             {
                 var parameters = new
@@ -58,12 +58,15 @@ public partial class ctrSections : UserControl
                 }
                 else
                 {
-                    // A null body is reported as a token problem, whatever the actual cause of the
-                    // failure.
-                    MessageBox.Show(modGeneral.g_strYouMustProvideAValidToken, modGeneral.g_ApplicationTile,
+                    MessageBox.Show(Helpers.GetErrorMessage(response), modGeneral.g_ApplicationTile,
                         MessageBoxButtons.OK, MessageBoxIcon.Information);
                     return;
                 }
+            }
+            else
+            {
+                MessageBox.Show(modGeneral.g_strYouMustProvideAValidToken, modGeneral.g_ApplicationTile,
+                    MessageBoxButtons.OK, MessageBoxIcon.Information);
             }
         }
         catch (Exception ex)
