@@ -186,9 +186,9 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls.PropertyCard
 				else
 					MessageBox.Show(modGeneral.g_strYouMustProvideAValidToken, modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Asterisk);
 			}
-			catch (Exception)
+			catch (Exception ex)
 			{
-
+				MessageBox.Show(ex.Message, modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Exclamation);
 			}
 		}
 		private void grdResult_CellMouseDown(System.Object sender, System.Windows.Forms.DataGridViewCellMouseEventArgs e)
@@ -205,8 +205,8 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls.PropertyCard
 
 		private async void BtnGetFields_Click(System.Object sender, System.EventArgs e)
 		{
-			// LoadFields is not awaited. It catches its own exceptions, so any failure is silent
-			// and leaves the grid unchanged.
+			// LoadFields is not awaited. It catches its own exceptions and shows them, and a failure
+			// leaves the grid unchanged.
 			LoadFields();
 		}
 
