@@ -111,8 +111,8 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls.PropertyCard
 
         /// <summary>
         /// Fetches the group and field settings for the object and rebuilds the grid with an
-        /// editable Values column. Any exception is swallowed, so a failure leaves the grid
-        /// unchanged.
+        /// editable Values column. Any exception is shown in a message box, and a failure leaves the
+        /// grid unchanged.
         /// </summary>
         private async void LoadFields()
         {
@@ -158,7 +158,7 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls.PropertyCard
                                 }
                                 // These column names must match the properties that
                                 // ConvertToDataTable produces, or the indexer throws and the catch
-                                // hides it.
+                                // shows it.
                                 foreach (DataGridViewColumn dc in grdResult.Columns)
                                 {
                                     grdResult.Columns["Values"].ReadOnly = false;
@@ -191,8 +191,9 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls.PropertyCard
                 else
                     MessageBox.Show(modGeneral.g_strYouMustProvideAValidToken, modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Asterisk);
             }
-            catch (Exception)
+            catch (Exception ex)
             {
+                MessageBox.Show(ex.Message, modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Warning);
             }
         }
 
