@@ -203,7 +203,7 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls.PropertyCard
                                 {
                                     // These settings do not depend on dc, so each pass of the loop
                                     // repeats the same work. If the data table lacks any of these
-                                    // column names, the indexer throws and the catch below hides
+                                    // column names, the indexer throws and the catch below shows
                                     // the error.
                                     grdResult.Columns["Values"].ReadOnly = false;
                                     grdResult.Columns["Values"].Visible = true;
@@ -236,8 +236,9 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls.PropertyCard
                 else
                     MessageBox.Show(modGeneral.g_strYouMustProvideAValidToken, modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Asterisk);
             }
-            catch (Exception)
+            catch (Exception ex)
             {
+                MessageBox.Show(ex.Message, modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Warning);
             }
         }
        
