@@ -140,8 +140,6 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls
             catch (Exception ex)
             {
                 grvProperties.Columns.Clear();
-                // Re-enables the button in case an error occurs while a search is still running.
-                btnExecute.Enabled = true;
 
                 MessageBox.Show(ex.Message, modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Warning);
             }
