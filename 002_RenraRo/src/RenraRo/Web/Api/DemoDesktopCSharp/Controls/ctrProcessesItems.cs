@@ -637,9 +637,6 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls
 			catch (Exception ex)
 			{
 				grvProperties.Columns.Clear();
-				// The button is re-enabled here as well, so an error in this handler cannot leave
-				// it disabled.
-				btnExecute.Enabled = true;
 				MessageBox.Show(ex.Message, modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Exclamation);
 			}
 			finally
