@@ -25,7 +25,6 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls
             grvProperties.Columns.Clear();
             try
             {
-                // With no token the handler does nothing at all, with no message shown.
                 string accessToken = Helpers.UToken;
                 if (!string.IsNullOrEmpty(accessToken))
                 {
@@ -54,8 +53,7 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls
                         }
                         else
                         {
-                            // An empty or null body is reported with the token message.
-                            MessageBox.Show(modGeneral.g_strYouMustProvideAValidToken, modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information);
+                            MessageBox.Show(modGeneral.g_strAnErrorOccurredPleaseTryAgain, modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information);
                             return;
                         }
                     }
@@ -64,6 +62,10 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls
                         MessageBox.Show("RecordGuid is required", modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information);
                         return;
                     }
+                }
+                else
+                {
+                    MessageBox.Show(modGeneral.g_strYouMustProvideAValidToken, modGeneral.g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information);
                 }
             }
             catch (Exception ex)
