@@ -92,6 +92,16 @@ Public Class CreateAndUpdateTests
                 Assert.Matches("^" & kind & " \d+ of " & objectName & " was updated \(2 fields\)\.$", message)
                 Assert.Equal("Changed", Saved(main, objectId, guid, "description"))
                 Assert.Equal("UPD-" & objectId, Saved(main, objectId, guid, "part_number"))
+
+                ' With the server out of reach, Get Fields tells the failure and Execute says an error occurred.
+                Dim panel = Open(main, operation)
+                g_address = "http://localhost:1/api/"
+                Try
+                    ClickForMessage(panel, "BtnGetFields")
+                    Assert.Equal("An error occurred. Please Try Again!", ClickForMessage(panel, "btnExecute"))
+                Finally
+                    g_address = BackEndUrl
+                End Try
             End Sub)
     End Sub
 

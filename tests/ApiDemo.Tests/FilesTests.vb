@@ -112,6 +112,11 @@ Public Class FilesTests
                 Assert.Equal("Record 3 has no primary file of version 1", ClickForMessage(panel, "btnExecute"))
                 Find(Of TextBox)(panel, "txtLocation").Text = " "
                 Assert.Equal("Please select a download location.", ClickForMessage(panel, "btnExecute"))
+
+                ' Backspace reaches the object id box, as digits do.
+                Dim backspace As New KeyPressEventArgs(ControlChars.Back)
+                GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Find(Of NumericUpDown)(panel, "numObjectId"), {backspace})
+                Assert.False(backspace.Handled)
             End Sub)
     End Sub
 

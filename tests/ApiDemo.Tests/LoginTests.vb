@@ -32,7 +32,7 @@ Public Class LoginTests
                 Dim login = ShowLogin()
                 Microsoft.Win32.Registry.SetValue(g_RegistryAddress, "Address", "http://unused.invalid/api/")
                 OnDialog(GetType(frmSettings)) = Sub(f)
-                                                     Find(Of TextBox)(f, "txtAddress").Text = BackEndUrl
+                                                     Find(Of TextBox)(f, "txtAddress").Text = " " & BackEndUrl & " "
                                                      Click(f, "btnSave")
                                                  End Sub
                 Click(login, "btnSettings")
@@ -44,6 +44,13 @@ Public Class LoginTests
                 nextLogin.Show()
                 Assert.True(WaitFor(Function() Find(Of Button)(nextLogin, "btnLogin").Enabled))
                 Assert.Equal(BackEndUrl, g_address)
+
+                ' A blank address is refused, and the form stays open for another.
+                Dim settings As New frmSettings()
+                settings.Show()
+                Find(Of TextBox)(settings, "txtAddress").Text = " "
+                Assert.StartsWith("Url is not valid!", ClickForMessage(settings, "btnSave"))
+                Assert.True(settings.Visible)
             End Sub)
     End Sub
 

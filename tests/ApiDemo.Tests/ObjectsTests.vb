@@ -56,6 +56,14 @@ Public Class ObjectsTests
         Run(Sub()
                 Dim panel = Execute(Open("Objects"))
                 Assert.Equal({"Documents", "Parts", "Projects", "Processes", "Cases", "CRM"}, Column(panel, "grdResult", "display_name"))
+
+                ' A server out of reach is told in a message.
+                g_address = "http://localhost:1/api/"
+                Try
+                    ClickForMessage(panel, "btnExecute")
+                Finally
+                    g_address = BackEndUrl
+                End Try
             End Sub)
     End Sub
 
