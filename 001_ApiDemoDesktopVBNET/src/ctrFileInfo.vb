@@ -41,11 +41,9 @@ Public Class ctrFileInfo
                     ' A blank file_name leaves the grid empty.
                     If Not String.IsNullOrWhiteSpace(objResult.file_name) Then
                         Dim l_collData As New List(Of FileInfoModel)
-                        Dim l_collCollection As List(Of FileInfoModel)
 
                         l_collData.Add(objResult)
-                        l_collCollection = l_collData
-                        grdResult.DataSource = Helpers.ConvertToDataTable(l_collCollection, "RecordInfo")
+                        grdResult.DataSource = Helpers.ConvertToDataTable(l_collData, "RecordInfo")
                     End If
                 Else
                     MessageBox.Show("An error occurred. Please Try Again!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)

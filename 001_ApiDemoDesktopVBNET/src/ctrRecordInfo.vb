@@ -62,9 +62,7 @@ Public Class ctrRecordInfo
 
                         oList.Add(oInfo)
 
-                        Dim lsInfo = oList
-
-                        grdResult.DataSource = Helpers.ConvertToDataTable(lsInfo, "RecordInfo")
+                        grdResult.DataSource = Helpers.ConvertToDataTable(oList, "RecordInfo")
 
                     End If
 

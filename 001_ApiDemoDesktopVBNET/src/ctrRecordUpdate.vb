@@ -105,8 +105,7 @@ Public Class ctrRecordUpdate
                 MessageBox.Show("You must provide a valid Token!", g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         Catch ex As Exception
-            Dim message As String = ex.Message
-            MessageBox.Show(message, g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(ex.Message, g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
 #End Region
@@ -169,8 +168,7 @@ Public Class ctrRecordUpdate
                 Exit Sub
             End If
         Catch ex As Exception
-            Dim message As String = ex.Message
-            MessageBox.Show(message, g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            MessageBox.Show(ex.Message, g_ApplicationTile, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
     Private Async Sub BtnGetFields_Click(sender As Object, e As EventArgs) Handles BtnGetFields.Click
