@@ -130,8 +130,8 @@ Public Class ctrObjectRecords
     Private Sub DataGridView_CellMouseDown(sender As Object, e As DataGridViewCellMouseEventArgs)
         Dim dgv As DataGridView = TryCast(sender, DataGridView)
         dgv.ContextMenuStrip = ContextMenuStrip1
-        ' Header clicks have a row index of -1 and leave the stored value unchanged.
-        If e.RowIndex < 0 Then Return
+        ' Header clicks have a row or column index of -1 and leave the stored value unchanged.
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
         If e.Button = Windows.Forms.MouseButtons.Right Then
             ' A right-click moves the current cell so the menu acts on the cell under the pointer.
             dgv.CurrentCell = dgv(e.ColumnIndex, e.RowIndex)

@@ -108,8 +108,8 @@ Public Class ctrObjectRecordsAdvancedSearch
     Private Sub DataGridView_CellMouseDown(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs)
         Dim multicolgrid As DataGridView = TryCast(sender, DataGridView)
         multicolgrid.ContextMenuStrip = ContextMenuStrip1
-        ' Header-row clicks leave the last remembered value in place.
-        If e.RowIndex < 0 Then
+        ' Header clicks (row or column -1) leave the last remembered value in place.
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then
             Return
         End If
         If e.Button = MouseButtons.Right Then
@@ -119,8 +119,7 @@ Public Class ctrObjectRecordsAdvancedSearch
         End If
 
         Try
-            ' A cell holding Nothing keeps the previous value. A row-header click gives column -1,
-            ' and the catch swallows the out-of-range error from that.
+            ' A cell holding Nothing keeps the previous value.
             If Not multicolgrid.Rows(e.RowIndex).Cells(e.ColumnIndex).Value Is Nothing Then
                 m_strSelectedCell = multicolgrid.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString
             End If

@@ -38,6 +38,12 @@ Public Class ObjectsTests
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>Right-clicks the grid's first row header, whose column index is -1 (Mono's grid raises no cell event there, so the panel's handler is called).</summary>
+    Private Shared Sub RightClickRowHeader(panel As Control, grid As String)
+        panel.GetType().GetMethod("DataGridView_CellMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(panel,
+            {Find(Of DataGridView)(panel, grid), New DataGridViewCellMouseEventArgs(-1, 0, 0, 0, New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))})
+    End Sub
+
     Private Shared Function Json(panel As Control) As String
         Return Find(Of RichTextBox)(panel, "txtJSON").Text
     End Function
@@ -125,6 +131,7 @@ Public Class ObjectsTests
                 Dim panel = Execute(Open("Object Records"), "numObjectId", 2, "txtSearchIn", "description", "txtSearchFor", "plate")
                 Assert.Equal({"11"}, Column(panel, "grvObjects", "record_id"))
                 Assert.Equal("Total items: 1", Find(Of Label)(panel, "lblTotal").Text)
+                RightClickRowHeader(panel, "grvObjects")
                 ClickRow(panel, 0)
                 Assert.Contains("PRT-1001", Find(Of DataGridView)(panel, "grvProperties").Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(2).Value)))
             End Sub)
@@ -137,6 +144,7 @@ Public Class ObjectsTests
                                     "txtSearchFor", "[{""part_number"":""0001""},{""description"":""manual""}]", "txtSearchIn", "part_number or description")
                 ' Of the data file's records 1 to 3 (other tests may add records after them).
                 Assert.Equal({"1", "3"}, Column(panel, "grvObjects", "record_id").Where(Function(id) CInt(id) <= 3))
+                RightClickRowHeader(panel, "grvObjects")
             End Sub)
     End Sub
 
