@@ -48,9 +48,12 @@ Public Class ctrObjectStructure
             If remaingItems.Count > 0 Then
                 ' Each pass attaches only items whose parent node is already in the tree, so the
                 ' service may list children before parents; for example, a grandchild listed first
-                ' is placed on the second pass.
+                ' is placed on the second pass. The loop stops when a pass places nothing, so items
+                ' whose parent never appears are left out.
                 Do
+                    Dim pendingCount = remaingItems.Count
                     remaingItems = AddChildren(remaingItems)
+                    If remaingItems.Count = pendingCount Then Exit Do
                 Loop While remaingItems.Count > 0
             End If
         End If
