@@ -33,11 +33,11 @@ namespace RenraRo.Web.Api.DemoDesktopCSharp.Controls
                 string token = Helpers.UToken;
                 if (!string.IsNullOrEmpty(token))
                 {
-                    // numObjectId is limited to 1 to 1000000 by the designer, so B is always in
+                    // numObjectId is limited to 1 to 1000000 by the designer, so object_id is always in
                     // that range.
                     var parameters = new
                     {
-                        B = numObjectId.Value
+                        object_id = numObjectId.Value
                     };
 
                     var Response = await Helpers.GetResponse<object>(parameters, "Objects/ObjectById?");
